@@ -1,0 +1,19 @@
+Option Strict Off
+Option Explicit On
+Imports Steema.TeeChart
+Imports Steema.TeeChart.Drawing
+Imports Steema.TeeChart.Styles
+Imports Steema.TeeChart.Themes
+Imports Steema.TeeChart.Tools
+Partial Public Class frmDrawS
+    Inherits System.Windows.Forms.Form
+#Region " Windows Form Designer generated code "
+
+    ''' <summary>
+    ''' This field is Public, unlike the others, so code outside the assembly can reach it.
+    ''' </summary>
+    Public WithEvents DrawLine2 As Steema.TeeChart.Tools.DrawLine
+
+#End Region
+
+End Class

@@ -1,0 +1,16 @@
+Public Class frmHelp
+
+    ''' <summary>
+    ''' InitializeComponent must run before any control on this form is used.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+End Class
