@@ -71,4 +71,27 @@ Partial Class frmDrawArch
     Friend WithEvents chkVisibleRC As System.Windows.Forms.CheckBox
     Friend WithEvents chkVisibleRA As System.Windows.Forms.CheckBox
     Friend WithEvents chkLogGainRight As System.Windows.Forms.CheckBox
+    ''' <summary>
+    ''' InitializeComponent must run before any control on this form is used.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents TChart1 As Steema.TeeChart.TChart
+    Friend WithEvents Axis1 As Steema.TeeChart.Axis
+    Friend WithEvents MarksTip1 As Steema.TeeChart.Tools.MarksTip
+    Friend WithEvents mnuMain As System.Windows.Forms.MainMenu
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem33 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGraphics As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuText As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPRINT As System.Windows.Forms.MenuItem
 End Class

@@ -14,6 +14,19 @@ Partial Public Class frmDrawS
     ''' </summary>
     Public WithEvents DrawLine2 As Steema.TeeChart.Tools.DrawLine
 
+    ''' <summary>
+    ''' InitializeComponent must run before any control on this form is used.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+        AxisDialog = New frmAxisEditor
+    End Sub
+
 #End Region
 
 End Class

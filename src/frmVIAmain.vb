@@ -56,5 +56,43 @@ Partial Public Class frmVIAmain
     Friend WithEvents btnM21 As System.Windows.Forms.Button
     Friend WithEvents btnM20 As System.Windows.Forms.Button
     Friend WithEvents mnuExistPlot As System.Windows.Forms.MenuItem
+    ''' <summary>
+    ''' InitializeComponent must run before any control on this form is used.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents tmrReadCommPort As System.Windows.Forms.Timer
+    Friend WithEvents btnClearArch As System.Windows.Forms.Button
+    Friend WithEvents btnM1 As System.Windows.Forms.Button
+    Friend WithEvents btmM2 As System.Windows.Forms.Button
+    Friend WithEvents btmM3 As System.Windows.Forms.Button
+    Friend WithEvents btmM4 As System.Windows.Forms.Button
+    Friend WithEvents lblGain As System.Windows.Forms.Label
+    Friend WithEvents btnWidth As System.Windows.Forms.Button
+    Friend WithEvents txtW As System.Windows.Forms.TextBox
+    Friend WithEvents txtFc As System.Windows.Forms.TextBox
+    Friend WithEvents lblWidth As System.Windows.Forms.Label
+    Friend WithEvents btnFc As System.Windows.Forms.Button
+    Friend WithEvents lblFc As System.Windows.Forms.Label
+    Friend WithEvents lblBaudRate As System.Windows.Forms.Label
+    Friend WithEvents lblComPort As System.Windows.Forms.Label
+    Friend WithEvents lblWInfo As System.Windows.Forms.Label
+    Friend WithEvents lblFcInfo As System.Windows.Forms.Label
+    Friend WithEvents SaveDlgAll As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents lblModeInfo As System.Windows.Forms.Label
 #End Region
 End Class

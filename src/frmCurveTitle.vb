@@ -1,0 +1,4 @@
+''' <summary>PlotMemory creates this window and uses nothing of it.</summary>
+Public Class frmCurveTitle
+    Inherits System.Windows.Forms.Form
+End Class
