@@ -491,12 +491,12 @@ SearchPorts:
 
     End Function
 
-    Private Sub cmbComPort_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbComPort_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbComPort.SelectedIndexChanged
         ' Combo index 0 maps to COM1.
         ComPort = cmbComPort.SelectedIndex + 1
     End Sub
 
-    Private Sub cmbBaudRate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbBaudRate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbBaudRate.SelectedIndexChanged
         ' Only the first five entries change BaudRate; any other selection leaves the previous
         ' rate in place.
         Select Case cmbBaudRate.SelectedIndex + 1
@@ -509,7 +509,7 @@ SearchPorts:
         End Select
     End Sub
 
-    Private Sub cmbGain_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbGain_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGain.SelectionChangeCommitted
         Dim btnMessageBTN As System.Windows.Forms.DialogResult
 
 ActionMessage:
@@ -550,7 +550,7 @@ ActionMessage:
         End If
     End Sub
 
-    Private Sub btnPoll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnPoll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPoll.Click
         Dim btnMessageBTN As System.Windows.Forms.DialogResult
 
 
@@ -703,7 +703,7 @@ ActionMessage:
 
     End Function
 
-    Private Sub btnClearArch_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnClearArch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearArch.Click
         Try
             'open the pv.ini profile file in the Bravo Vision Files directory
             FileOpen(1, "c:\Program Files\GARMEREX-Technology\PV.ini", OpenMode.Output, OpenAccess.Write)
@@ -721,102 +721,101 @@ ActionMessage:
 
     ''' <summary>
     ''' Selects the stored memory, then re-polls so the setup values match the recalled sweep.
-    ''' PerformClick does nothing while btnPoll is disabled or hidden.
     ''' </summary>
-    Private Sub btnM1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnM1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnM1.Click
         SendReceiveData("M01")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
-    Private Sub btmM2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btmM2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM2.Click
         SendReceiveData("M02")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
-    Private Sub btmM3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btmM3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM3.Click
         SendReceiveData("M03")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
-    Private Sub btmM4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btmM4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM4.Click
         SendReceiveData("M04")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM5.Click
         SendReceiveData("M05")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM6.Click
         SendReceiveData("M06")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM7.Click
         SendReceiveData("M07")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM8.Click
         SendReceiveData("M08")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM9.Click
         SendReceiveData("M09")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM10.Click
         SendReceiveData("M10")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM11.Click
         SendReceiveData("M11")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM12.Click
         SendReceiveData("M12")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM13.Click
         SendReceiveData("M13")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM14.Click
         SendReceiveData("M14")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM15.Click
         SendReceiveData("M15")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     Private Sub btmM16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmM16.Click
         SendReceiveData("M16")
         btnDrawS.Enabled = False
-        btnPoll.PerformClick()
+        btnPoll_Click(btnPoll, EventArgs.Empty)
     End Sub
 
     ''' <summary>

@@ -31,13 +31,7 @@ Public Class Rs232
         End Get
     End Property
 
-    Public ReadOnly Property InputStreamString() As String
-        Get
-            Return System.Text.Encoding.ASCII.GetString(mInput)
-        End Get
-    End Property
-
-    Public ReadOnly Property IsOpen() As Boolean
+    Private ReadOnly Property IsOpen() As Boolean
         Get
             Return mClient IsNot Nothing
         End Get
