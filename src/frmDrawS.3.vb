@@ -9,6 +9,14 @@ Partial Public Class frmDrawS
 #End Region
 
     Private Sub mnuAxisEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAxisEditor.Click
+        EditAxes(TChart1, AxisDialog, Me)
+    End Sub
+
+    ''' <summary>
+    ''' Chart Axes > Axis Editor of either chart window: the dialog shows the chart's axes and its
+    ''' values go back to them.
+    ''' </summary>
+    Friend Shared Sub EditAxes(ByVal TChart1 As Steema.TeeChart.TChart, ByVal AxisDialog As frmAxisEditor, ByVal Owner As Form)
         ' Set textboxes to equal chart axes ranges and labels
 
         With AxisDialog
@@ -51,7 +59,8 @@ Partial Public Class frmDrawS
             End If
 
             ' Show the axis setting dialog 
-            .ShowDialog(Me)
+            .ShowDialog(Owner)
+
 
             ' If checkboxes are checked, set automatic attribute of axis to true
             ' If not checked them set to false

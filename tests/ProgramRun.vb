@@ -34,7 +34,45 @@ Public Class ProgramRun
         Return Application.OpenForms.OfType(Of T)().ToList()
     End Function
 
+    ''' <summary>
+    ''' Opens a plot window as the user does: Get New Plot, then Show New Plot.
+    ''' </summary>
+    Public Function ShowNewPlot() As frmDrawS
+        Main.btnAll.PerformClick()
+        Main.btnDrawS.PerformClick()
+        Return Windows(Of frmDrawS)().Last()
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal dialog that opens while the caller's action runs: Answer gets the
+    ''' dialog's window once it is up.
+    ''' </summary>
+    Public Shared Sub WithDialog(ByVal Answer As Action(Of Form), ByVal Action As Action)
+        Dim Before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim Typist As New Timer With {.Interval = 200}
+        AddHandler Typist.Tick, Sub()
+                                    Dim Dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) Not Before.Contains(f) AndAlso f.Visible)
+                                    If Dialog Is Nothing Then Return
+                                    Typist.Stop()
+                                    Answer(Dialog)
+                                End Sub
+        Typist.Start()
+        Action()
+        Typist.Dispose()
+    End Sub
+
+    ''' <summary>Clicks the dialog's button with that text.</summary>
+    Public Shared Sub Click(ByVal Dialog As Form, ByVal Text As String)
+        Dim Found As Button = All(Of Button)(Dialog).First(Function(b) b.Text.Replace("&", "") = Text)
+        Found.PerformClick()
+    End Sub
+
+    Public Shared Function All(Of T As Control)(ByVal Parent As Control) As IEnumerable(Of T)
+        Return Parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(Of T)(c).Concat(If(TypeOf c Is T, {DirectCast(c, T)}, {})))
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
+
         For Each Window As Form In Application.OpenForms.Cast(Of Form)().ToList()
             Window.Dispose()
         Next

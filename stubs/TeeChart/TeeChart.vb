@@ -69,7 +69,6 @@ Namespace Steema.TeeChart
         Public View3D As Boolean = True
         Public Zoom As Integer = 100
         Public Rotation As Integer = 345
-        Public Elevation As Integer = 345
     End Class
 
     Public Class AxisLabels
@@ -152,6 +151,10 @@ Namespace Steema.TeeChart
         Public ReadOnly Walls As New Walls
         Public ReadOnly Series As New List(Of Series)
         Public ReadOnly Tools As New List(Of Tools.Tool)
+        ''' <summary>Shows the MarksTip tools' point values under the mouse.</summary>
+        Public ReadOnly ToolTip As New ToolTip
+        Private mPlot As Rectangle
+        Private mXLow, mXHigh As Double
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
@@ -176,6 +179,7 @@ Namespace Steema.TeeChart
             Dim shown As List(Of Series) = Series.FindAll(Function(s) s.Active AndAlso s.Count > 0)
             Dim xLow, xHigh As Double
             Axes.Bottom.Range(shown.SelectMany(Function(s) s.XValues.Items), xLow, xHigh)
+            mPlot = plot : mXLow = xLow : mXHigh = xHigh
             For Each side As Axis In New Axis() {Axes.Left, Axes.Right}
                 Dim onSide As List(Of Series) = shown.FindAll(Function(s) (s.VertAxis = VerticalAxis.Right) = side.OtherSide OrElse s.VertAxis = VerticalAxis.Both)
                 Dim yLow, yHigh As Double
@@ -207,6 +211,21 @@ Namespace Steema.TeeChart
             g.DrawString(Axes.Bottom.Title.Text, Me.Font, Brushes.Black, plot.Left + plot.Width \ 2 - 40, plot.Bottom + 16)
             MyBase.OnPaint(e)
         End Sub
+
+        ''' <summary>Each active MarksTip shows the value of its series' point nearest the mouse.</summary>
+        Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+            Dim x As Double = mXLow + (e.X - mPlot.Left) / Math.Max(mPlot.Width, 1) * (mXHigh - mXLow)
+            For Each tip As Tools.MarksTip In Tools.OfType(Of Tools.MarksTip)()
+                If tip.Active AndAlso tip.Series IsNot Nothing AndAlso tip.Series.Count > 0 Then
+                    Dim nearest As Integer = Enumerable.Range(0, tip.Series.Count).OrderBy(Function(i) Math.Abs(tip.Series.XValues(i) - x)).First()
+                    Dim text As String = tip.Series.YValues(nearest).ToString("0.###")
+                    If tip.Style = MarksStyles.XY Then text = tip.Series.XValues(nearest).ToString("0.###") & " " & text
+                    ToolTip.SetToolTip(Me, text)
+                End If
+            Next
+            MyBase.OnMouseMove(e)
+        End Sub
+
     End Class
 End Namespace
 
