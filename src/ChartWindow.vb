@@ -2,6 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports Steema.TeeChart
 Imports Steema.TeeChart.Styles
+Imports System.Xml.Linq
 
 ''' <summary>
 ''' What the two chart windows, frmDrawS and frmDrawArch, do alike: each window's handlers hand
@@ -149,7 +150,170 @@ Friend Module ChartWindow
         Next
     End Sub
 
+    ''' <summary>The values of one plot, in the order of its points.</summary>
+    Public Function Readings(ByVal Chart As TChart, ByVal Title As String) As Single()
+        Dim Curve As Series = Plot(Chart, Title)
+        If Curve Is Nothing Then Return New Single() {}
+        Return Enumerable.Range(0, Curve.Count).Select(Function(i) CSng(Curve.YValues(i))).ToArray()
+    End Function
+
+    ''' <summary>The sweep's centre and width in MHz, from the frequencies of its points.</summary>
+    Public Sub Span(ByVal Chart As TChart, ByRef Fc As Single, ByRef Width As Single)
+        Dim Sweep As ValueList = Plot(Chart, "SWR").XValues
+        If Sweep.Count = 0 Then Return
+        Fc = CSng((Sweep(0) + Sweep(Sweep.Count - 1)) / 2)
+        Width = CSng(Sweep(Sweep.Count - 1) - Sweep(0))
+    End Sub
+
+    ''' <summary>The readouts of point Index of the plots as they are drawn, and Q.</summary>
+    Public Sub ShowPoint(ByVal Window As Form, ByVal Chart As TChart, ByVal Index As Integer, ByVal Q As Single)
+        Dim Fc, Width As Single
+        Dim Plots() As String = {"Reactance", "Resistance", "Impedance", "PhaseAngle", "GammaMag", "GammaAng", "SWR", "ReturnLoss", "LinearGain", "PhaseGain", "LogGain", "GroupDelay"}
+        Dim Values As Single()() = Plots.Select(Function(Title) Readings(Chart, Title).Concat(New Single(Index) {}).ToArray()).ToArray()
+
+        Span(Chart, Fc, Width)
+        frmVIAmain.ShowValues(Window, Width, Fc, Index, Values(0), Values(1), Values(2), Values(3), Values(4), Values(5), Values(6), Values(7), Values(8), Values(9), Values(10), Values(11), Q)
+    End Sub
+
+    ''' <summary>The sweep as a table: a row of column names (Freq and the plots' titles), a row a point.</summary>
+    Private Function Table(ByVal Chart As TChart) As List(Of String())
+        Dim Curves As List(Of Series) = Chart.Series.FindAll(Function(Curve) Curve.Count > 0)
+        Dim Rows As New List(Of String())
+        Dim i As Integer
+
+        Rows.Add({"Freq"}.Concat(Curves.Select(Function(Curve) Curve.Title)).ToArray())
+        For i = 0 To If(Curves.Count = 0, -1, Curves(0).Count - 1)
+            Rows.Add({Curves(0).XValues(i)}.Concat(Curves.Select(Function(Curve) Curve.YValues(i))).Select(Function(v) v.ToString("0.######", Globalization.CultureInfo.InvariantCulture)).ToArray())
+        Next i
+        Return Rows
+    End Function
+
+    ''' <summary>Archive Your Chart: the sweep in a .garmerex archive.</summary>
+    Public Sub WriteArchive(ByVal Chart As TChart, ByVal FileName As String, ByVal Q As String)
+        Dim Fc, Width As Single
+
+        Span(Chart, Fc, Width)
+        IO.File.WriteAllLines(FileName, {String.Join(vbTab, Chart.Header.Text, Fc, Width, frmVIAmain.Zzero, Q)}.Concat(Table(Chart).Select(Function(Row) String.Join(vbTab, Row))))
+    End Sub
+
+    ''' <summary>
+    ''' Open and Import: reads an archive into a chart window's plots and readouts; a file that is
+    ''' no archive gives a message.
+    ''' </summary>
+    Public Sub ReadArchive(ByVal Window As Form, ByVal FileName As String)
+        Dim Chart As TChart = Window.Controls("TChart1")
+        Dim Lines() As String = IO.File.ReadAllLines(FileName)
+        Dim Columns As New Dictionary(Of String, Single())
+        Dim Names(), Head() As String
+        Dim i, j As Integer
+
+        Try
+            Head = Lines(0).Split(vbTab)
+            Names = Lines(1).Split(vbTab)
+            If Names(0) <> "Freq" Or Head.Length <> 5 Then Throw New FormatException()
+            For j = 0 To Names.Length - 1
+                Columns(Names(j)) = New Single(Lines.Length - 3) {}
+                For i = 2 To Lines.Length - 1
+                    Columns(Names(j))(i - 2) = Single.Parse(Lines(i).Split(vbTab)(j), Globalization.CultureInfo.InvariantCulture)
+                Next i
+            Next j
+            For Each Title As String In {"Reactance", "Resistance", "Impedance", "PhaseAngle", "GammaMag", "GammaAng", "SWR", "ReturnLoss", "LinearGain", "PhaseGain", "LogGain", "GroupDelay"}
+                If Not Columns.ContainsKey(Title) Then Columns(Title) = New Single(Lines.Length - 3) {}
+            Next
+        Catch ex As Exception
+            MessageBox.Show(FileName & " is not an archive of this program.", "Archive")
+            Return
+        End Try
+
+        frmVIAmain.ChartTitle = Head(0)
+        frmVIAmain.PlotCurves(Window, Columns("Freq"), 0, Lines.Length - 3, If(Names.Contains("LinearGain"), "R-X & G-P", "R-X"), Columns("Reactance"), Columns("Resistance"), Columns("Impedance"), Columns("PhaseAngle"), Columns("GammaMag"), Columns("GammaAng"), Columns("SWR"), Columns("ReturnLoss"), Columns("LinearGain"), Columns("PhaseGain"), Columns("LogGain"), Columns("GroupDelay"))
+        ShowPoint(Window, Chart, (Lines.Length - 3) \ 2, Val(Head(4)))
+    End Sub
+
+    ''' <summary>Asks for a file name; Nothing when cancelled.</summary>
+    Public Function AskFile(ByVal Dialog As FileDialog) As String
+        If Dialog.ShowDialog() <> DialogResult.OK Then Return Nothing
+        Return Dialog.FileName
+    End Function
+
+    ''' <summary>Export Graphics: the chart's picture in that format.</summary>
+    Public Sub ExportImage(ByVal Chart As TChart, ByVal Dialog As FileDialog, ByVal Kind As Imaging.ImageFormat)
+        Dim FileName As String = AskFile(Dialog)
+        If FileName IsNot Nothing Then Chart.Bitmap().Save(FileName, Kind)
+    End Sub
+
+    ''' <summary>
+    ''' Export Data: every point's values as delimited text (TEXT, and EXCEL with commas), an HTML
+    ''' table (HTML, and WORD, which opens it) or XML.
+    ''' </summary>
+    Public Sub ExportData(ByVal Chart As TChart, ByVal Dialog As FileDialog, ByVal Kind As String)
+        Dim FileName As String = AskFile(Dialog)
+        Dim Rows As List(Of String()) = Table(Chart)
+
+        If FileName Is Nothing Then Return
+        Select Case Kind
+            Case "TEXT", "EXCEL"
+                IO.File.WriteAllLines(FileName, Rows.Select(Function(Row) String.Join(If(Kind = "TEXT", vbTab, ","), Row)))
+            Case "HTML", "WORD"
+                IO.File.WriteAllText(FileName, "<html><body><table border=""1"">" & String.Concat(Rows.Select(Function(Row) "<tr><td>" & String.Join("</td><td>", Row) & "</td></tr>" & vbCrLf)) & "</table></body></html>")
+            Case "XML"
+                Dim Points As New XElement("Chart", New XAttribute("Title", Chart.Header.Text))
+                For Each Row As String() In Rows.Skip(1)
+                    Points.Add(New XElement("Point", Rows(0).Select(Function(Name, Column) New XAttribute(Name, Row(Column)))))
+                Next
+                Points.Save(FileName)
+        End Select
+    End Sub
+
+    ''' <summary>Save Report: the readouts, then the sweep, as delimited text.</summary>
+    Public Sub WriteReport(ByVal Window As Form, ByVal Chart As TChart, ByVal Dialog As FileDialog)
+        Dim FileName As String = AskFile(Dialog)
+        Dim Lines As New List(Of String) From {Chart.Header.Text}
+
+        If FileName Is Nothing Then Return
+        For Each Name As String In {"lblFctext|lblFc", "lblQText|lblQ"}.Concat(Enumerable.Range(0, Readouts.GetLength(0)).Select(Function(i) Readouts(i, 1) & "|" & Readouts(i, 0)))
+            For Each Caption As Control In Window.Controls.Find(Name.Split("|"c)(0), True)
+                Lines.Add(Caption.Text.Trim() & vbTab & Window.Controls.Find(Name.Split("|"c)(1), True)(0).Text)
+            Next
+        Next
+        Lines.Add("")
+        Lines.AddRange(Table(Chart).Select(Function(Row) String.Join(vbTab, Row)))
+        IO.File.WriteAllLines(FileName, Lines)
+    End Sub
+
+    ''' <summary>A copy of a control as it is drawn, its child controls drawn over it.</summary>
+    Public Function Picture(ByVal Part As Control) As Bitmap
+        Dim Copy As New Bitmap(Math.Max(Part.Width, 1), Math.Max(Part.Height, 1))
+        Dim i As Integer
+
+        Part.DrawToBitmap(Copy, New Rectangle(0, 0, Copy.Width, Copy.Height))
+        Using Canvas As Graphics = Graphics.FromImage(Copy)
+            For i = Part.Controls.Count - 1 To 0 Step -1
+                If Part.Controls(i).Visible Then
+                    Using Child As Bitmap = Picture(Part.Controls(i))
+                        Canvas.DrawImage(Child, Part.Controls(i).Location)
+                    End Using
+                End If
+            Next i
+        End Using
+        Return Copy
+    End Function
+
+    ''' <summary>Print: the chart on one page, handed to the print system.</summary>
+
+    Public Sub PrintChart(ByVal Chart As TChart)
+        Dim Page As New Printing.PrintDocument
+
+        AddHandler Page.PrintPage, Sub(sender, e) e.Graphics.DrawImage(Chart.Bitmap(), e.MarginBounds.Location)
+        Try
+            Page.Print()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Print")
+        End Try
+    End Sub
+
     ''' <summary>Chart Plots > Smith Chart: the sweep's impedance, normalised to Zo.</summary>
+
     Public Sub ShowSmithChart(ByVal Chart As TChart, ByVal Title As String)
         Dim Smith As New frmSmith
         Dim Resistance As Series = Plot(Chart, "Resistance")

@@ -121,4 +121,40 @@ Partial Public Class frmDrawArch
         frmDrawS.EditAxes(TChart1, New frmAxisEditor, Me)
     End Sub
 
+    Private Sub mnuArchive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuArchive.Click
+        Dim FileName As String = AskFile(SaveFileDialogArchive)
+        If FileName IsNot Nothing Then WriteArchive(TChart1, FileName, lblQ.Text)
+    End Sub
+
+    Private Sub mnuImportData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImportData.Click, mnuOpenDataFile.Click
+        Dim FileName As String = AskFile(OpenFileDialogArchives)
+        If FileName IsNot Nothing Then ReadArchive(Me, FileName)
+    End Sub
+
+    Private Sub mnuBMP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBMP.Click, mnuJPEG.Click, mnuGIF.Click, mnuTIFF.Click
+        Dim Kinds As New Dictionary(Of Object, Imaging.ImageFormat) From {{mnuBMP, Imaging.ImageFormat.Bmp}, {mnuJPEG, Imaging.ImageFormat.Jpeg}, {mnuGIF, Imaging.ImageFormat.Gif}, {mnuTIFF, Imaging.ImageFormat.Tiff}}
+        ExportImage(TChart1, SaveFileDialogImage, Kinds(sender))
+    End Sub
+
+    Private Sub mnuWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWord.Click, mnuEXCEL.Click, mnuASCI.Click, mnuHTML.Click, mnuXML.Click
+        Dim Kinds As New Dictionary(Of Object, String) From {{mnuWord, "WORD"}, {mnuEXCEL, "EXCEL"}, {mnuASCI, "TEXT"}, {mnuHTML, "HTML"}, {mnuXML, "XML"}}
+        ExportData(TChart1, SaveFileDialogData, Kinds(sender))
+    End Sub
+
+    Private Sub mnuReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReport.Click
+        WriteReport(Me, TChart1, SaveFileDialogReport)
+    End Sub
+
+    Private Sub mnuPRINT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPRINT.Click
+        PrintChart(TChart1)
+    End Sub
+
+    Private Sub mnuEXIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEXIT.Click
+        Close()
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopy.Click
+        Clipboard.SetImage(TChart1.Bitmap())
+    End Sub
+
 End Class

@@ -165,4 +165,94 @@ Partial Public Class frmDrawS
         TChart1.Invalidate()
     End Sub
 
+    Private Sub mnuArchive_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuArchive.Click
+        Dim FileName As String = AskFile(SaveFileDialogArchive)
+        If FileName IsNot Nothing Then WriteArchive(TChart1, FileName, lblQ.Text)
+    End Sub
+
+    Private Sub mnuImportData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuImportData.Click
+        Dim FileName As String = AskFile(New OpenFileDialog With {.Filter = SaveFileDialogArchive.Filter})
+        If FileName IsNot Nothing Then ReadArchive(Me, FileName)
+    End Sub
+
+    Private Sub mnuBMP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBMP.Click, mnuJPEG.Click, mnuGIF.Click, mnuTIFF.Click
+        Dim Kinds As New Dictionary(Of Object, Imaging.ImageFormat) From {{mnuBMP, Imaging.ImageFormat.Bmp}, {mnuJPEG, Imaging.ImageFormat.Jpeg}, {mnuGIF, Imaging.ImageFormat.Gif}, {mnuTIFF, Imaging.ImageFormat.Tiff}}
+        ExportImage(TChart1, SaveFileDialogImage, Kinds(sender))
+    End Sub
+
+    Private Sub mnuWord_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWord.Click, mnuEXCEL.Click, mnuASCI.Click, mnuHTML.Click, mnuXML.Click
+        Dim Kinds As New Dictionary(Of Object, String) From {{mnuWord, "WORD"}, {mnuEXCEL, "EXCEL"}, {mnuASCI, "TEXT"}, {mnuHTML, "HTML"}, {mnuXML, "XML"}}
+        ExportData(TChart1, SaveFileDialogData, Kinds(sender))
+    End Sub
+
+    Private Sub mnuReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReport.Click
+        WriteReport(Me, TChart1, SaveFileDialogReport)
+    End Sub
+
+    Private Sub mnuPRINT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPRINT.Click
+        PrintChart(TChart1)
+    End Sub
+
+    Private Sub mnuEXIT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEXIT.Click
+        Close()
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopy.Click
+        Clipboard.SetImage(TChart1.Bitmap())
+    End Sub
+
+    Private Sub mnuPrintAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintAll.Click
+        prtDocAllDlg.Document = prtDocAll
+        If prtDocAllDlg.ShowDialog() = DialogResult.OK Then
+            Try
+                prtDocAll.Print()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "Print")
+            End Try
+        End If
+    End Sub
+
+    Private Sub prtPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prtPreview.Click
+        prtPreviewDlg.Document = prtDocAll
+        prtPreviewDlg.ShowDialog()
+    End Sub
+
+    ''' <summary>The graph and the numbers: a copy of the window, scaled to the page.</summary>
+    Private Sub prtDocAll_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtDocAll.PrintPage
+        Dim Scale As Single
+
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
+        memoryImage = Picture(Me)
+        Scale = Math.Min(1.0F, Math.Min(e.MarginBounds.Width / Width, e.MarginBounds.Height / Height))
+        e.Graphics.DrawImage(memoryImage, e.MarginBounds.Left, e.MarginBounds.Top, Width * Scale, Height * Scale)
+
+    End Sub
+
+    Private Sub chkTimer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkTimer.CheckedChanged
+        tmrGetData.Enabled = chkTimer.Checked
+    End Sub
+
+    ''' <summary>Real-time data: the main window reads the unit's current trace into this window.</summary>
+    Private Sub tmrGetData_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrGetData.Tick
+        Dim Main As frmVIAmain = Application.OpenForms.OfType(Of frmVIAmain)().FirstOrDefault()
+
+        tmrGetData.Stop()
+        If Main IsNot Nothing Then Main.PlotCurrentTrace(Me)
+        tmrGetData.Enabled = chkTimer.Checked
+    End Sub
+
+    ''' <summary>
+    ''' The frequency cursor: the readouts follow the scroll bar, whose highest value is
+    ''' Maximum - LargeChange + 1.
+    ''' </summary>
+    Private Sub scb1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles scb1.Scroll
+        Dim Points As Integer = SWR.Count
+        Dim Index As Integer
+
+        If Points = 0 Then Return
+        Index = CInt((e.NewValue - scb1.Minimum) * (Points - 1) / (scb1.Maximum - scb1.LargeChange + 1 - scb1.Minimum))
+        ShowPoint(Me, TChart1, Index, Val(lblQ.Text))
+        lblFreqCur.Text = Format(SWR.XValues(Index), "0.000") & " MHz"
+    End Sub
+
 End Class

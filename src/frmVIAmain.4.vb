@@ -33,10 +33,11 @@ Partial Public Class frmVIAmain
 
     ''' <summary>
     ''' Reads the current memory trace into the shared final arrays, derives the other values and
-    ''' opens a plot window. Any exception, including a non-numeric reading or an index past the
-    ''' trimmed arrays, ends in one "Memory Read Error" box and no plot.
+    ''' opens a plot window, or redraws SMen when one is given. Any exception, including a
+    ''' non-numeric reading or an index past the trimmed arrays, ends in one "Memory Read Error"
+    ''' box and no plot.
     ''' </summary>
-    Private Sub PlotMemory()
+    Private Sub PlotMemory(Optional ByVal SMen As frmDrawS = Nothing)
         Dim VdataX(201) As String
         Dim VdataR(201) As String
         Dim VdataG(201) As String
@@ -52,7 +53,8 @@ Partial Public Class frmVIAmain
         Dim FcPlusBW As Single
         Dim ii As Integer
         Dim Mem As New frmCurveTitle
-        Dim SMen As New frmDrawS
+        If SMen Is Nothing Then SMen = New frmDrawS
+
         Dim FirstDataIndex As Integer
         Dim Skip As Integer
 

@@ -100,7 +100,14 @@ Partial Public Class frmVIAmain
         PlotMemory()
     End Sub
 
-    Private Sub btnDrawArchives_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrawArchives.Click
+    ''' <summary>Real-time data of a plot window: the unit's current trace redrawn in it.</summary>
+    Friend Sub PlotCurrentTrace(ByVal Window As frmDrawS)
+        GetCurrentSetupDataFromBravo()
+        PlotMemory(Window)
+    End Sub
+
+    Private Sub btnDrawArchives_Click(
+ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrawArchives.Click
         Dim Arch As New frmDrawArch
 
         Arch.Show()
@@ -177,8 +184,11 @@ Partial Public Class frmVIAmain
     Public Shared Sub ShowValues(ByVal Window As Form, ByVal SystemWidth As Single, ByVal SystemFc As Single, ByVal Index As Integer, ByVal XFinalArray() As Single, ByVal RFinalArray() As Single, ByVal ZFinalArray() As Single, ByVal AngleArray() As Single, ByVal GammaMagArray() As Single, ByVal GammaAngArray() As Single, ByVal SFinalArray() As Single, ByVal ReturnLossArray() As Single, ByVal LinearGainArray() As Single, ByVal PhaseAngleGainArray() As Single, ByVal GainLogArray() As Single, ByVal GroupDelayArray() As Single, ByVal Q As Single)
         Dim Readouts As New Dictionary(Of String, Single()) From {{"lblZ", ZFinalArray}, {"lblA", AngleArray}, {"lblR", RFinalArray}, {"lblX", XFinalArray}, {"lblVSW", SFinalArray}, {"lblRL", ReturnLossArray}, {"lblGammaM", GammaMagArray}, {"lblGammaA", GammaAngArray}, {"lblLGain", LinearGainArray}, {"lblAngleGain", PhaseAngleGainArray}, {"lblLogGain", GainLogArray}, {"lblGD", GroupDelayArray}}
 
+        Dim Points As Integer = ChartWindow.Plot(Window.Controls("TChart1"), "SWR").Count
+
         'the point's frequency in kHz
-        Window.Controls.Find("lblFc", True)(0).Text = Format((SystemFc - SystemWidth / 2 + Index * SystemWidth / SweepPoints) * 1000, "0.000")
+        Window.Controls.Find("lblFc", True)(0).Text = Format((SystemFc - SystemWidth / 2 + Index * SystemWidth / (Points - 1)) * 1000, "0.000")
+
         For Each Readout As KeyValuePair(Of String, Single()) In Readouts
             For Each Found As Control In Window.Controls.Find(Readout.Key, True)
                 Found.Text = Format(Readout.Value(Index), "0.000")

@@ -48,18 +48,26 @@ Public Class ProgramRun
     ''' dialog's window once it is up.
     ''' </summary>
     Public Shared Sub WithDialog(ByVal Answer As Action(Of Form), ByVal Action As Action)
+        Dim Watcher As Timer = WhenDialogOpens(Answer)
+        Action()
+        Watcher.Dispose()
+    End Sub
+
+    ''' <summary>Answers the next window that opens, once it is up; returns the watch.</summary>
+    Public Shared Function WhenDialogOpens(ByVal Answer As Action(Of Form)) As Timer
         Dim Before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
         Dim Typist As New Timer With {.Interval = 200}
         AddHandler Typist.Tick, Sub()
                                     Dim Dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) Not Before.Contains(f) AndAlso f.Visible)
                                     If Dialog Is Nothing Then Return
-                                    Typist.Stop()
+                                    Typist.Dispose()
                                     Answer(Dialog)
                                 End Sub
         Typist.Start()
-        Action()
-        Typist.Dispose()
-    End Sub
+        Return Typist
+    End Function
+
+
 
     ''' <summary>Clicks the dialog's button with that text.</summary>
     Public Shared Sub Click(ByVal Dialog As Form, ByVal Text As String)
@@ -76,6 +84,8 @@ Public Class ProgramRun
         For Each Window As Form In Application.OpenForms.Cast(Of Form)().ToList()
             Window.Dispose()
         Next
+        Application.DoEvents()
         Unit.Stop()
+
     End Sub
 End Class
