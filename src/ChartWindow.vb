@@ -82,7 +82,39 @@ Friend Module ChartWindow
         Next i
     End Sub
 
+    ''' <summary>Noise Filter on: smooths every plot, keeping its values to put back.</summary>
+    Public Sub FilterPlots(ByVal Chart As TChart, ByVal Unfiltered As Dictionary(Of Series, Single()), ByVal Smooth As Func(Of Single(), Single()))
+        Dim Smoothed() As Single
+        Dim i As Integer
+
+        UnfilterPlots(Chart, Unfiltered)
+        For Each Curve As Series In Chart.Series
+            If Curve.Count > 0 Then
+                Unfiltered(Curve) = Readings(Chart, Curve.Title)
+                Smoothed = Smooth(Unfiltered(Curve))
+                For i = 0 To Curve.Count - 1
+                    Curve.YValues(i) = Smoothed(i)
+                Next i
+            End If
+        Next
+        Chart.Invalidate()
+    End Sub
+
+    ''' <summary>Noise Filter off: puts back the values that FilterPlots smoothed.</summary>
+    Public Sub UnfilterPlots(ByVal Chart As TChart, ByVal Unfiltered As Dictionary(Of Series, Single()))
+        Dim i As Integer
+
+        For Each Values As KeyValuePair(Of Series, Single()) In Unfiltered
+            For i = 0 To Values.Value.Length - 1
+                Values.Key.YValues(i) = Values.Value(i)
+            Next i
+        Next
+        Unfiltered.Clear()
+        Chart.Invalidate()
+    End Sub
+
     ''' <summary>Checks one item of a menu and unchecks the others.</summary>
+
     Public Sub CheckOne(ByVal Item As MenuItem)
         For Each Other As MenuItem In Item.Parent.MenuItems
             Other.Checked = Other Is Item

@@ -117,7 +117,22 @@ Partial Public Class frmDrawArch
         If IsNumeric(Rotation) Then TChart1.Aspect.Rotation = CInt(Rotation)
     End Sub
 
-    Private Sub mnuAxisEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAxisEditor.Click
+    ''' <summary>Each series' values as they were before the noise filter smoothed them.</summary>
+    Private UnfilteredValues As New Dictionary(Of Series, Single())
+    ''' <summary>The plot window whose FilterArray smooths this window's plots.</summary>
+    Private Smoother As frmDrawS
+
+    Private Sub chkFilter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkFilter.CheckedChanged
+        If chkFilter.Checked = True Then
+            If Smoother Is Nothing Then Smoother = New frmDrawS
+            FilterPlots(TChart1, UnfilteredValues, AddressOf Smoother.Smooth)
+        Else
+            UnfilterPlots(TChart1, UnfilteredValues)
+        End If
+    End Sub
+
+    Private Sub mnuAxisEditor_Click(
+ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAxisEditor.Click
         frmDrawS.EditAxes(TChart1, New frmAxisEditor, Me)
     End Sub
 

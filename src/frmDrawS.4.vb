@@ -10,41 +10,22 @@ Partial Public Class frmDrawS
 
     ''' <summary>Smooths every plotted series with FilterArray; the ends keep their values.</summary>
     Private Sub FilterGraphs()
-        Dim Values() As Single
-        Dim i As Integer
-
-        UnfilterGraphs()
-        For Each Curve As Series In TChart1.Series
-            If Curve.Count > 0 Then
-                ReDim Values(Curve.Count - 1)
-                For i = 0 To Curve.Count - 1
-                    Values(i) = CSng(Curve.YValues(i))
-                Next i
-                UnfilteredValues(Curve) = Values
-                PlotLow = 0
-                PlotHigh = Curve.Count - 1
-                FinalFilteredArray = Values.Clone()
-                FilterArray(Values)
-                For i = 0 To Curve.Count - 1
-                    Curve.YValues(i) = FinalFilteredArray(i)
-                Next i
-            End If
-        Next
-        TChart1.Invalidate()
+        FilterPlots(TChart1, UnfilteredValues, AddressOf Smooth)
     End Sub
 
     ''' <summary>Puts back the values that FilterGraphs smoothed.</summary>
     Private Sub UnfilterGraphs()
-        Dim i As Integer
-
-        For Each Unfiltered As KeyValuePair(Of Series, Single()) In UnfilteredValues
-            For i = 0 To Unfiltered.Value.Length - 1
-                Unfiltered.Key.YValues(i) = Unfiltered.Value(i)
-            Next i
-        Next
-        UnfilteredValues.Clear()
-        TChart1.Invalidate()
+        UnfilterPlots(TChart1, UnfilteredValues)
     End Sub
+
+    ''' <summary>The values of one plot smoothed by FilterArray; the first and last four keep theirs.</summary>
+    Friend Function Smooth(ByVal Values() As Single) As Single()
+        PlotLow = 0
+        PlotHigh = Values.Length - 1
+        FinalFilteredArray = Values.Clone()
+        FilterArray(Values)
+        Return FinalFilteredArray
+    End Function
 
     Private Sub frmDrawS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadSettings(TChart1)

@@ -27,6 +27,12 @@ Public Class FileMenuTests
             Assert.Equal(Plot.lblZ.Text, Archive.lblZ.Text)
             Assert.Equal(Plot.lblQ.Text, Archive.lblQ.Text)
             Assert.Equal("unit", Archive.TChart1.Header.Text)
+            Dim Raw As Double = Archive.Reactance.YValues(20)
+            Archive.chkFilter.Checked = True
+            Assert.NotEqual(Raw, Archive.Reactance.YValues(20))
+            Archive.chkFilter.Checked = False
+            Assert.Equal(Raw, Archive.Reactance.YValues(20))
+
             IO.File.WriteAllText(Path, "not an archive")
             Dim Message As String = Nothing
             ProgramRun.WithDialog(Sub(Dialog)
