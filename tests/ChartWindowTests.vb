@@ -60,7 +60,7 @@ Public Class ChartWindowTests
     End Sub
 
     <Fact>
-    Public Sub ViewShowsTheReadoutsOfVisiblePlots()
+    Public Sub ViewWindowAndToolsMenus()
         Using Run As New ProgramRun()
             Dim Plot As frmDrawS = Run.ShowNewPlot()
             Plot.chkVisibleX.Checked = False
@@ -69,6 +69,21 @@ Public Class ChartWindowTests
             Assert.True(Plot.lblZ.Visible)
             Plot.mnuAllCfs.PerformClick()
             Assert.True(Plot.lblX.Visible)
+            Plot.mnuMaximizePlot.PerformClick()
+            Assert.Equal(DockStyle.Fill, Plot.TChart1.Dock)
+            Plot.mnuGradient.PerformClick()
+            Assert.True(Plot.TChart1.Panel.Gradient.Visible)
+            Plot.mnuSeriesVs.PerformClick()
+            Assert.False(Plot.chkVisibleS.Checked)
+            Assert.False(Plot.SWR.Active)
+            Plot.mnuDrawLine.PerformClick()
+            Assert.True(Plot.DrawLine1.EnableDraw)
+            ProgramRun.WithDialog(Sub(Dialog)
+                                      ProgramRun.All(Of TextBox)(Dialog).First().Text = "30"
+                                      ProgramRun.Click(Dialog, "OK")
+                                  End Sub, Sub() Plot.mnuRotateEditor.PerformClick())
+            Assert.Equal(30, Plot.TChart1.Aspect.Rotation)
+
         End Using
     End Sub
 
