@@ -19,6 +19,9 @@ Friend Module ChartWindow
     ''' <summary>The plot of each readout label, and the label that names it.</summary>
     Private ReadOnly Readouts(,) As String = {{"lblVSW", "lblSWRText", "SWR"}, {"lblZ", "lblZText", "Impedance"}, {"lblX", "lblXText", "Reactance"}, {"lblR", "lblRText", "Resistance"}, {"lblA", "lblAngleText", "PhaseAngle"}, {"lblRL", "lblReturnLossText", "ReturnLoss"}, {"lblGammaM", "lblGammaMText", "GammaMag"}, {"lblGammaA", "lblGammaAText", "GammaAng"}, {"lblLGain", "lblLgainText", "LinearGain"}, {"lblAngleGain", "lblAngleGainText", "PhaseGain"}, {"lblLogGain", "lblLogGainText", "LogGain"}, {"lblGD", "lblGDtext", "GroupDelay"}}
 
+    ''' <summary>The plots in the order that PlotCurves and ShowValues take their values.</summary>
+    Private ReadOnly ValueOrder() As String = {"Reactance", "Resistance", "Impedance", "PhaseAngle", "GammaMag", "GammaAng", "SWR", "ReturnLoss", "LinearGain", "PhaseGain", "LogGain", "GroupDelay"}
+
     Public Function Plot(ByVal Chart As TChart, ByVal Title As String) As Series
         Return Chart.Series.Find(Function(Curve) Curve.Title = Title)
     End Function
@@ -200,8 +203,7 @@ Friend Module ChartWindow
     ''' <summary>The readouts of point Index of the plots as they are drawn, and Q.</summary>
     Public Sub ShowPoint(ByVal Window As Form, ByVal Chart As TChart, ByVal Index As Integer, ByVal Q As Single)
         Dim Fc, Width As Single
-        Dim Plots() As String = {"Reactance", "Resistance", "Impedance", "PhaseAngle", "GammaMag", "GammaAng", "SWR", "ReturnLoss", "LinearGain", "PhaseGain", "LogGain", "GroupDelay"}
-        Dim Values As Single()() = Plots.Select(Function(Title) Readings(Chart, Title).Concat(New Single(Index) {}).ToArray()).ToArray()
+        Dim Values As Single()() = ValueOrder.Select(Function(Title) Readings(Chart, Title).Concat(New Single(Index) {}).ToArray()).ToArray()
 
         Span(Chart, Fc, Width)
         frmVIAmain.ShowValues(Window, Width, Fc, Index, Values(0), Values(1), Values(2), Values(3), Values(4), Values(5), Values(6), Values(7), Values(8), Values(9), Values(10), Values(11), Q)
@@ -249,7 +251,8 @@ Friend Module ChartWindow
                     Columns(Names(j))(i - 2) = Single.Parse(Lines(i).Split(vbTab)(j), Globalization.CultureInfo.InvariantCulture)
                 Next i
             Next j
-            For Each Title As String In {"Reactance", "Resistance", "Impedance", "PhaseAngle", "GammaMag", "GammaAng", "SWR", "ReturnLoss", "LinearGain", "PhaseGain", "LogGain", "GroupDelay"}
+            For Each Title As String In ValueOrder
+
                 If Not Columns.ContainsKey(Title) Then Columns(Title) = New Single(Lines.Length - 3) {}
             Next
         Catch ex As Exception
