@@ -558,6 +558,7 @@ ActionMessage:
 
         If UnitOnFlag = True Then
             btnAll.Enabled = True
+            btnDrawS.Enabled = False
             GetCurrentSetupDataFromBravo()
             Find_VersionH()
             Find_PlotTypes()

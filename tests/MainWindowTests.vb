@@ -64,9 +64,11 @@ Public Class MainWindowTests
     Public Sub SetFcWidthAndZoChangeTheUnit()
         Using Run As New ProgramRun()
             With Run.Main
+                .btnAll.PerformClick()
                 .TabControl1.SelectedTab = .TabPage1
                 .txtFc.Text = "146000"
                 .btnFc.PerformClick()
+                Assert.False(.btnDrawS.Enabled) 'the sweep read before is gone
                 .txtW.Text = "5000"
                 .btnWidth.PerformClick()
                 .txtZzero.Text = "75"
@@ -76,6 +78,8 @@ Public Class MainWindowTests
                 Assert.Equal("75", .txtZzeroInfo.Text)
                 Assert.Equal(75, Run.Unit.Current.Zo)
                 Assert.Equal("F146000000", frmVIAmain.OriginalS100CommandStringValues(1))
+                .TabControl1.SelectedTab = .TabPage2
+                Assert.Equal(146, Run.ShowNewPlot().Reactance.XValues(50), 2)
             End With
         End Using
     End Sub
