@@ -1109,7 +1109,7 @@ Partial Class frmDrawS
         '
         Me.lblFc.BackColor = System.Drawing.Color.White
         Me.lblFc.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblFc.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblFc.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblFc.ForeColor = System.Drawing.Color.Black
         Me.lblFc.Location = New System.Drawing.Point(0, 0)
         Me.lblFc.Name = "lblFc"
@@ -1121,7 +1121,7 @@ Partial Class frmDrawS
         '
         Me.lblZ.BackColor = System.Drawing.Color.White
         Me.lblZ.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblZ.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblZ.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblZ.ForeColor = System.Drawing.Color.Black
         Me.lblZ.Location = New System.Drawing.Point(0, 32)
         Me.lblZ.Name = "lblZ"
@@ -1133,7 +1133,7 @@ Partial Class frmDrawS
         '
         Me.lblA.BackColor = System.Drawing.Color.White
         Me.lblA.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblA.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblA.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblA.ForeColor = System.Drawing.Color.Black
         Me.lblA.Location = New System.Drawing.Point(0, 64)
         Me.lblA.Name = "lblA"
@@ -1145,7 +1145,7 @@ Partial Class frmDrawS
         '
         Me.lblR.BackColor = System.Drawing.Color.White
         Me.lblR.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblR.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblR.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblR.ForeColor = System.Drawing.Color.Black
         Me.lblR.Location = New System.Drawing.Point(0, 96)
         Me.lblR.Name = "lblR"
@@ -1157,7 +1157,7 @@ Partial Class frmDrawS
         '
         Me.lblX.BackColor = System.Drawing.Color.White
         Me.lblX.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblX.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblX.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblX.ForeColor = System.Drawing.Color.Black
         Me.lblX.Location = New System.Drawing.Point(0, 128)
         Me.lblX.Name = "lblX"
@@ -1169,7 +1169,7 @@ Partial Class frmDrawS
         '
         Me.lblVSW.BackColor = System.Drawing.Color.White
         Me.lblVSW.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblVSW.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblVSW.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblVSW.ForeColor = System.Drawing.Color.Black
         Me.lblVSW.Location = New System.Drawing.Point(0, 160)
         Me.lblVSW.Name = "lblVSW"
@@ -1181,7 +1181,7 @@ Partial Class frmDrawS
         '
         Me.lblRL.BackColor = System.Drawing.Color.White
         Me.lblRL.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblRL.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblRL.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblRL.ForeColor = System.Drawing.Color.Black
         Me.lblRL.Location = New System.Drawing.Point(0, 192)
         Me.lblRL.Name = "lblRL"
@@ -1284,7 +1284,7 @@ Partial Class frmDrawS
         '
         Me.lblGammaA.BackColor = System.Drawing.Color.White
         Me.lblGammaA.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblGammaA.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGammaA.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblGammaA.ForeColor = System.Drawing.Color.Black
         Me.lblGammaA.Location = New System.Drawing.Point(0, 256)
         Me.lblGammaA.Name = "lblGammaA"
@@ -1309,7 +1309,7 @@ Partial Class frmDrawS
         '
         Me.lblGammaM.BackColor = System.Drawing.Color.White
         Me.lblGammaM.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblGammaM.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGammaM.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblGammaM.ForeColor = System.Drawing.Color.Black
         Me.lblGammaM.Location = New System.Drawing.Point(0, 224)
         Me.lblGammaM.Name = "lblGammaM"
@@ -1347,7 +1347,7 @@ Partial Class frmDrawS
         '
         Me.lblLGain.BackColor = System.Drawing.Color.White
         Me.lblLGain.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblLGain.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblLGain.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblLGain.ForeColor = System.Drawing.Color.Black
         Me.lblLGain.Location = New System.Drawing.Point(0, 288)
         Me.lblLGain.Name = "lblLGain"
@@ -1372,7 +1372,7 @@ Partial Class frmDrawS
         '
         Me.lblAngleGain.BackColor = System.Drawing.Color.White
         Me.lblAngleGain.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblAngleGain.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAngleGain.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblAngleGain.ForeColor = System.Drawing.Color.Black
         Me.lblAngleGain.Location = New System.Drawing.Point(0, 320)
         Me.lblAngleGain.Name = "lblAngleGain"
@@ -1397,7 +1397,7 @@ Partial Class frmDrawS
         '
         Me.lblLogGain.BackColor = System.Drawing.Color.White
         Me.lblLogGain.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblLogGain.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblLogGain.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblLogGain.ForeColor = System.Drawing.Color.Black
         Me.lblLogGain.Location = New System.Drawing.Point(0, 352)
         Me.lblLogGain.Name = "lblLogGain"
@@ -1609,7 +1609,7 @@ Partial Class frmDrawS
         '
         Me.lblQ.BackColor = System.Drawing.Color.White
         Me.lblQ.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblQ.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblQ.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblQ.ForeColor = System.Drawing.Color.Black
         Me.lblQ.Location = New System.Drawing.Point(0, 416)
         Me.lblQ.Name = "lblQ"
@@ -1712,7 +1712,7 @@ Partial Class frmDrawS
         '
         Me.lblGD.BackColor = System.Drawing.Color.White
         Me.lblGD.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.lblGD.Font = New System.Drawing.Font("Arial", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGD.Font = New System.Drawing.Font("Arial", 22.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblGD.ForeColor = System.Drawing.Color.Black
         Me.lblGD.Location = New System.Drawing.Point(0, 384)
         Me.lblGD.Name = "lblGD"
