@@ -32,6 +32,16 @@ Friend Module ChartWindow
         Return Plot(Chart, PlotOfBox(BoxName))
     End Function
 
+    ''' <summary>The plot of an axis box: chkActivate..., chkReflCoef and the like, and their Right twins.</summary>
+    Private Function AxisPlotOf(ByVal Chart As TChart, ByVal Box As CheckBox) As Series
+        Return PlotOf(Chart, Box.Name.Replace("Right", "").Replace("chkActivate", "").Replace("chk", ""))
+    End Function
+
+    ''' <summary>The check boxes of a window, in and under its controls.</summary>
+    Private Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
+        Return Parent.Controls.OfType(Of CheckBox)().Concat(Parent.Controls.Cast(Of Control)().SelectMany(AddressOf Boxes))
+    End Function
+
     ''' <summary>The controls of a window with that name; none while the window is being built.</summary>
     Private Function Named(ByVal Box As Control, ByVal Name As String) As Control()
         Dim Window As Form = Box.FindForm()
@@ -52,8 +62,7 @@ Friend Module ChartWindow
     ''' </summary>
     Public Sub PutOnAxis(ByVal Chart As TChart, ByVal Box As CheckBox)
         Dim OnRight As Boolean = Box.Name.EndsWith("Right")
-        Dim Name As String = Box.Name.Replace("Right", "").Replace("chkActivate", "").Replace("chk", "")
-        Dim Curve As Series = PlotOf(Chart, Name)
+        Dim Curve As Series = AxisPlotOf(Chart, Box)
 
 
         If Not Box.Checked Or Curve Is Nothing Then Return
@@ -83,6 +92,20 @@ Friend Module ChartWindow
                 Readout.Visible = AllPlots OrElse (Curve IsNot Nothing AndAlso Curve.Active)
             Next
         Next i
+    End Sub
+
+    ''' <summary>
+    ''' View > Maximize Plots: the chart fills the window, or goes back to the bounds it had before.
+    ''' </summary>
+    Public Sub MaximizeChart(ByVal Chart As TChart, ByVal Item As MenuItem)
+        Item.Checked = Not Item.Checked
+        If Item.Checked Then
+            Chart.Tag = Chart.Bounds
+            Chart.Bounds = Chart.Parent.ClientRectangle
+            Chart.BringToFront()
+        Else
+            Chart.Bounds = Chart.Tag
+        End If
     End Sub
 
     ''' <summary>Noise Filter on: smooths every plot, keeping its values to put back.</summary>
@@ -157,7 +180,10 @@ Friend Module ChartWindow
         IO.File.WriteAllLines(SettingsFile, Lines)
     End Sub
 
-    ''' <summary>A chart window that opens starts from the saved settings, when there are any.</summary>
+    ''' <summary>
+    ''' A chart window that opens starts from the saved settings, when there are any, and its Plot
+    ''' On/Off and Left/Right Axis boxes show them.
+    ''' </summary>
     Public Sub LoadSettings(ByVal Chart As TChart)
         Dim Settings As New Dictionary(Of String, String)
         Dim Values() As String
@@ -182,6 +208,12 @@ Friend Module ChartWindow
                 Curve.VertAxis = CInt(Values(2))
                 Curve.Pointer.Visible = CBool(Values(3))
             End If
+        Next
+        For Each Box As CheckBox In Boxes(Chart.FindForm())
+            Curve = PlotOf(Chart, Box.Name.Replace("chkVisible", ""))
+            If Curve IsNot Nothing Then Box.Checked = Curve.Active
+            Curve = AxisPlotOf(Chart, Box)
+            If Curve IsNot Nothing Then Box.Checked = (Curve.VertAxis = VerticalAxis.Right) = Box.Name.EndsWith("Right")
         Next
     End Sub
 

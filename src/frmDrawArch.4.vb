@@ -27,9 +27,7 @@ Partial Public Class frmDrawArch
     End Sub
 
     Private Sub mnuMaximizePlot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMaximizePlot.Click
-        mnuMaximizePlot.Checked = Not mnuMaximizePlot.Checked
-        TChart1.Dock = If(mnuMaximizePlot.Checked, DockStyle.Fill, DockStyle.None)
-        TChart1.BringToFront()
+        MaximizeChart(TChart1, mnuMaximizePlot)
     End Sub
 
     Private Sub mnuBackGroundColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBackGroundColor.Click

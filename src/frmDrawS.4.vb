@@ -49,9 +49,7 @@ Partial Public Class frmDrawS
     End Sub
 
     Private Sub mnuMaximizePlot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMaximizePlot.Click
-        mnuMaximizePlot.Checked = Not mnuMaximizePlot.Checked
-        TChart1.Dock = If(mnuMaximizePlot.Checked, DockStyle.Fill, DockStyle.None)
-        TChart1.BringToFront()
+        MaximizeChart(TChart1, mnuMaximizePlot)
     End Sub
 
     Private Sub mnuBackGroundColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBackGroundColor.Click
@@ -213,12 +211,21 @@ Partial Public Class frmDrawS
         tmrGetData.Enabled = chkTimer.Checked
     End Sub
 
-    ''' <summary>Real-time data: the main window reads the unit's current trace into this window.</summary>
+    ''' <summary>
+    ''' Real-time data: the main window reads the unit's current trace into this window, smoothed
+    ''' while Noise Filter is on; a trace that cannot be read stops real-time data.
+    ''' </summary>
     Private Sub tmrGetData_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrGetData.Tick
         Dim Main As frmVIAmain = Application.OpenForms.OfType(Of frmVIAmain)().FirstOrDefault()
 
         tmrGetData.Stop()
-        If Main IsNot Nothing Then Main.PlotCurrentTrace(Me)
+        If Main Is Nothing Then Return
+        If Main.PlotCurrentTrace(Me) Then
+            UnfilteredValues.Clear()
+            If chkFilter.Checked Then FilterGraphs()
+        Else
+            chkTimer.Checked = False
+        End If
         tmrGetData.Enabled = chkTimer.Checked
     End Sub
 

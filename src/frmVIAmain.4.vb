@@ -35,9 +35,9 @@ Partial Public Class frmVIAmain
     ''' Reads the current memory trace into the shared final arrays, derives the other values and
     ''' opens a plot window, or redraws SMen when one is given. Any exception, including a
     ''' non-numeric reading or an index past the trimmed arrays, ends in one "Memory Read Error"
-    ''' box and no plot.
+    ''' box and no plot, and False.
     ''' </summary>
-    Private Sub PlotMemory(Optional ByVal SMen As frmDrawS = Nothing)
+    Private Function PlotMemory(Optional ByVal SMen As frmDrawS = Nothing) As Boolean
         Dim VdataX(201) As String
         Dim VdataR(201) As String
         Dim VdataG(201) As String
@@ -209,14 +209,16 @@ Partial Public Class frmVIAmain
 
             SMen.Text = "BRAVO PC Vision Memory PLOTS                                        GARMEREX Technology"
             SMen.Show()
+            Return True
 
 
         Catch ex As Exception
             MessageBox.Show("Memory Read Error", "Memory Error")
+            Return False
         End Try
 
 
-    End Sub
+    End Function
 
     ' ************************** BUTTON CLICK OF MEMORY TRACES *******************
 

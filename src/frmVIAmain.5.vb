@@ -100,11 +100,14 @@ Partial Public Class frmVIAmain
         PlotMemory()
     End Sub
 
-    ''' <summary>Real-time data of a plot window: the unit's current trace redrawn in it.</summary>
-    Friend Sub PlotCurrentTrace(ByVal Window As frmDrawS)
+    ''' <summary>
+    ''' Real-time data of a plot window: the unit's current trace redrawn in it; False when it
+    ''' could not be read.
+    ''' </summary>
+    Friend Function PlotCurrentTrace(ByVal Window As frmDrawS) As Boolean
         GetCurrentSetupDataFromBravo()
-        PlotMemory(Window)
-    End Sub
+        Return PlotMemory(Window)
+    End Function
 
     Private Sub btnDrawArchives_Click(
 ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrawArchives.Click

@@ -69,8 +69,13 @@ Public Class ChartWindowTests
             Assert.True(Plot.lblZ.Visible)
             Plot.mnuAllCfs.PerformClick()
             Assert.True(Plot.lblX.Visible)
+            Dim Bounds As Rectangle = Plot.TChart1.Bounds
             Plot.mnuMaximizePlot.PerformClick()
-            Assert.Equal(DockStyle.Fill, Plot.TChart1.Dock)
+            Application.DoEvents()
+            Assert.Equal(Plot.ClientRectangle, Plot.TChart1.Bounds)
+            Plot.mnuMaximizePlot.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(Bounds, Plot.TChart1.Bounds)
             Plot.mnuGradient.PerformClick()
             Assert.True(Plot.TChart1.Panel.Gradient.Visible)
             Plot.mnuSeriesVs.PerformClick()
@@ -109,12 +114,16 @@ Public Class ChartWindowTests
         Using Run As New ProgramRun()
             Dim Plot As frmDrawS = Run.ShowNewPlot()
             Plot.chkVisibleZ.Checked = False
+            Plot.chkActivateSRight.Checked = True
             Plot.mnuLegend.PerformClick()
             Plot.mnuSaveSetting.PerformClick()
             Plot.Close()
             Dim Archive As New frmDrawArch
             Archive.Show()
             Assert.False(Archive.Impedance.Active)
+            Assert.False(Archive.chkVisibleZ.Checked)
+            Assert.True(Archive.chkActivateSRight.Checked)
+            Assert.False(Archive.chkActivateS.Checked)
             Assert.True(Archive.TChart1.Legend.Visible)
             Run.Main.btnClearArch.PerformClick()
             Plot = Run.ShowNewPlot()
@@ -135,12 +144,17 @@ Public Class ChartWindowTests
             Archive.mnuRL.PerformClick()
             Archive.mnuPointOff.PerformClick()
             Assert.False(Archive.ReturnLoss.Pointer.Visible)
+            Dim Repainted As Boolean 'with the new range
+            AddHandler Archive.TChart1.Invalidated, Sub() Repainted = Archive.TChart1.Axes.Left.Maximum = 80
             ProgramRun.WithDialog(Sub(Dialog)
                                       Dim Editor As frmAxisEditor = Dialog
                                       Editor.txtTitleB.Text = "MHz"
+                                      Editor.txtMaxSL.Text = "80"
+                                      Editor.chkMNL.Checked = False
                                       Editor.btnOK.PerformClick()
                                   End Sub, Sub() Archive.mnuAxisEditor.PerformClick())
             Assert.Equal("MHz", Archive.TChart1.Axes.Bottom.Title.Text)
+            Assert.True(Repainted)
         End Using
     End Sub
 End Class

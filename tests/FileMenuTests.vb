@@ -112,6 +112,7 @@ Public Class FileMenuTests
     Public Sub RealTimeDataFollowsTheUnit()
         Using Run As New ProgramRun()
             Dim Plot As frmDrawS = Run.ShowNewPlot()
+            Plot.chkFilter.Checked = True
             Plot.chkTimer.Checked = True
             Run.Main.TabControl1.SelectedTab = Run.Main.TabPage1
             Run.Main.txtFc.Text = "146000"
@@ -122,11 +123,33 @@ Public Class FileMenuTests
             End While
             Assert.Equal(146, Plot.Reactance.XValues(50), 3)
             Plot.chkTimer.Checked = False
+            Dim Smoothed As Single() = Readings(Plot.TChart1, "Impedance")
+            Plot.chkFilter.Checked = False 'the new sweep as it was read, and smoothed before
+            Assert.Equal(Run.Unit.Impedance(Plot.Reactance.XValues(10) * 1000000.0).Imaginary, Plot.Reactance.YValues(10), 1)
+            Assert.Equal(Plot.Smooth(Readings(Plot.TChart1, "Impedance")), Smoothed)
             Run.Unit.Current.Fc = 147000000
             Threading.Thread.Sleep(500)
             Application.DoEvents()
             Assert.Equal(146, Plot.Reactance.XValues(50), 3)
             Assert.Single(ProgramRun.Windows(Of frmDrawS)())
+            Run.Unit.Stop() 'a unit that stops answering: one error box, then real-time is off
+            Dim Errors As Integer
+            Dim Watch As Timer = Nothing
+            Dim Answer As Action(Of Form) = Nothing
+            Answer = Sub(Box)
+                         Errors += 1
+                         Box.Close()
+                         Watch = ProgramRun.WhenDialogOpens(Answer)
+                     End Sub
+            Watch = ProgramRun.WhenDialogOpens(Answer)
+            Plot.chkTimer.Checked = True
+            Waited.Restart()
+            While Plot.chkTimer.Checked And Waited.ElapsedMilliseconds < 3000
+                Application.DoEvents()
+            End While
+            Watch.Dispose()
+            Assert.False(Plot.chkTimer.Checked)
+            Assert.Equal(1, Errors)
         End Using
     End Sub
 

@@ -79,11 +79,42 @@ Namespace Steema.TeeChart
     Public Class Axis
         Inherits Component
         Public Horizontal, OtherSide As Boolean
-        Public Automatic As Boolean = True
         Public AutomaticMaximum As Boolean = True
         Public AutomaticMinimum As Boolean = True
-        Public Minimum As Double
-        Public Maximum As Double
+        ''' <summary>The chart that draws the axis: it repaints when the range or Automatic changes.</summary>
+        Friend Chart As Control
+        Private mAutomatic As Boolean = True
+        Private mMinimum, mMaximum As Double
+
+        Public Property Automatic As Boolean
+            Get
+                Return mAutomatic
+            End Get
+            Set(ByVal value As Boolean)
+                mAutomatic = value
+                Chart?.Invalidate()
+            End Set
+        End Property
+
+        Public Property Minimum As Double
+            Get
+                Return mMinimum
+            End Get
+            Set(ByVal value As Double)
+                mMinimum = value
+                Chart?.Invalidate()
+            End Set
+        End Property
+
+        Public Property Maximum As Double
+            Get
+                Return mMaximum
+            End Get
+            Set(ByVal value As Double)
+                mMaximum = value
+                Chart?.Invalidate()
+            End Set
+        End Property
         Public Visible As Boolean = True
         Public ReadOnly Labels As New AxisLabels
         Public ReadOnly Title As New TextShape
@@ -158,6 +189,9 @@ Namespace Steema.TeeChart
 
         Public Sub New()
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+            For Each side As Axis In New Axis() {Axes.Left, Axes.Right, Axes.Top, Axes.Bottom}
+                side.Chart = Me
+            Next
         End Sub
 
         ''' <summary>The chart as a picture of its current size.</summary>
