@@ -37,11 +37,6 @@ Friend Module ChartWindow
         Return PlotOf(Chart, Box.Name.Replace("Right", "").Replace("chkActivate", "").Replace("chk", ""))
     End Function
 
-    ''' <summary>The check boxes of a window, in and under its controls.</summary>
-    Private Function Boxes(ByVal Parent As Control) As IEnumerable(Of CheckBox)
-        Return Parent.Controls.OfType(Of CheckBox)().Concat(Parent.Controls.Cast(Of Control)().SelectMany(AddressOf Boxes))
-    End Function
-
     ''' <summary>The controls of a window with that name; none while the window is being built.</summary>
     Private Function Named(ByVal Box As Control, ByVal Name As String) As Control()
         Dim Window As Form = Box.FindForm()
@@ -209,7 +204,7 @@ Friend Module ChartWindow
                 Curve.Pointer.Visible = CBool(Values(3))
             End If
         Next
-        For Each Box As CheckBox In Boxes(Chart.FindForm())
+        For Each Box As CheckBox In Chart.FindForm().Controls.OfType(Of CheckBox)()
             Curve = PlotOf(Chart, Box.Name.Replace("chkVisible", ""))
             If Curve IsNot Nothing Then Box.Checked = Curve.Active
             Curve = AxisPlotOf(Chart, Box)
