@@ -2,8 +2,15 @@ Imports Bravo_Vision_v0._0
 
 Public Class FileMenuTests
 
-    ''' <summary>Types a path into a file dialog and confirms it.</summary>
+    ''' <summary>
+    ''' Types a path into a file dialog and confirms it, once the dialog has had half a second to
+    ''' settle: under Mono, a file dialog confirmed in its first moments sometimes hangs.
+    ''' </summary>
     Private Shared Sub Choose(ByVal Dialog As Form, ByVal Path As String)
+        Dim Settle As Stopwatch = Stopwatch.StartNew()
+        While Settle.ElapsedMilliseconds < 500
+            Application.DoEvents()
+        End While
         ProgramRun.All(Of ComboBox)(Dialog).Last(Function(Box) Box.GetType() Is GetType(ComboBox)).Text = Path
         ProgramRun.Click(Dialog, If(ProgramRun.All(Of Button)(Dialog).Any(Function(b) b.Text.Replace("&", "") = "Save"), "Save", "Open"))
     End Sub
