@@ -58,8 +58,10 @@ Partial Public Class frmDrawS
                 .chkMNB.Checked = False
             End If
 
-            ' Show the axis setting dialog 
-            .ShowDialog(Owner)
+            ' Show the axis setting dialog; the axes change only when OK closes it. Under Mono the
+            ' dialog keeps the result of its last showing, so it starts again from None.
+            .DialogResult = DialogResult.None
+            If .ShowDialog(Owner) <> DialogResult.OK Then Exit Sub
 
 
             ' If checkboxes are checked, set automatic attribute of axis to true
@@ -72,10 +74,9 @@ Partial Public Class frmDrawS
                 TChart1.Axes.Left.Automatic = False
             End If
             ' Set the minimum and maximum values of the chart x and y axes
-            TChart1.Axes.Left.Minimum = .txtMinSL.Text
-            ' The Minimum and Maximum text is converted to a number implicitly. Text that is not
-            ' numeric throws an exception that this handler does not catch.
-            TChart1.Axes.Left.Maximum = .txtMaxSL.Text
+            ' A limit box that is empty or not numeric leaves that limit as it was.
+            If IsNumeric(.txtMinSL.Text) Then TChart1.Axes.Left.Minimum = .txtMinSL.Text
+            If IsNumeric(.txtMaxSL.Text) Then TChart1.Axes.Left.Maximum = .txtMaxSL.Text
             ' Set the titles for the x and y axes
             CType(TChart1.Axes.Left.Title, Steema.TeeChart.Drawing.TextShape).Text = .txtTitleL.Text
             ' Set the axis labels formats
@@ -89,8 +90,8 @@ Partial Public Class frmDrawS
                 TChart1.Axes.Right.Automatic = False
             End If
             ' Set the minimum and maximum values of the chart x and y axes
-            TChart1.Axes.Right.Minimum = .txtMinSR.Text
-            TChart1.Axes.Right.Maximum = .txtMaxSR.Text
+            If IsNumeric(.txtMinSR.Text) Then TChart1.Axes.Right.Minimum = .txtMinSR.Text
+            If IsNumeric(.txtMaxSR.Text) Then TChart1.Axes.Right.Maximum = .txtMaxSR.Text
             ' Set the titles for the x and y axes
             CType(TChart1.Axes.Right.Title, Steema.TeeChart.Drawing.TextShape).Text = .txtTitleR.Text
             ' Set the axis labels formats
@@ -104,8 +105,8 @@ Partial Public Class frmDrawS
                 TChart1.Axes.Bottom.Automatic = False
             End If
             ' Set the minimum and maximum values of the chart x and y axes
-            TChart1.Axes.Bottom.Minimum = .txtMinSB.Text
-            TChart1.Axes.Bottom.Maximum = .txtMaxSB.Text
+            If IsNumeric(.txtMinSB.Text) Then TChart1.Axes.Bottom.Minimum = .txtMinSB.Text
+            If IsNumeric(.txtMaxSB.Text) Then TChart1.Axes.Bottom.Maximum = .txtMaxSB.Text
             ' Set the titles for the x and y axes
             CType(TChart1.Axes.Bottom.Title, Steema.TeeChart.Drawing.TextShape).Text = .txtTitleB.Text
             ' Set the axis labels formats

@@ -350,6 +350,6 @@ Partial Public Class frmDrawS
 	''' the Ansi marshalling choice changes nothing here. Coordinates and sizes are in the logical
 	''' units of each device context. dwRop selects how source and destination pixels combine.
 	''' </summary>
-	Private Declare Ansi Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Integer) As Long
+	Private Declare Ansi Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Integer) As Boolean
 #End Region
 End Class

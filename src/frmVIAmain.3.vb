@@ -366,9 +366,7 @@ Partial Public Class frmVIAmain
             If GraphArray(QLow) - GraphArray(QLow - 1) <> 0.0 Then
                 FQayLow = FQayLow / (GraphArray(QLow) - GraphArray(QLow - 1)) 'slope
             Else
-                ' Dividing by 0.001 multiplies the offset by 1000 when the two neighbouring points
-                ' are equal.
-                FQayLow = CSng(FQayLow / 0.001) 'avoid divide by zero
+                FQayLow = 0.001 'avoid divide by zero
             End If
 
             'find frequency of corner low
@@ -472,7 +470,7 @@ SearchPorts:
             End If
         Next i
 
-        If IsPortABravo(i) = False Then
+        If i > 8 Then
             'Bravo not found
             UnitOnFlag = False
             btnAll.Enabled = False
@@ -660,6 +658,7 @@ ActionMessage:
             txtUnitType.Text = "Bravo II"
         Else
             CommandSet("D101", 3)
+            SendReceiveData("D101")
             GlobalDataMode = "R-X"
             txtUnitType.Text = "Bravo"
         End If

@@ -38,12 +38,12 @@ Partial Public Class frmVIAmain
     ''' box and no plot, and False.
     ''' </summary>
     Private Function PlotMemory(Optional ByVal SMen As frmDrawS = Nothing) As Boolean
-        Dim VdataX(201) As String
-        Dim VdataR(201) As String
-        Dim VdataG(201) As String
-        Dim VdataP(201) As String
+        Dim VdataX(203) As String
+        Dim VdataR(203) As String
+        Dim VdataG(203) As String
+        Dim VdataP(203) As String
         Dim VdataS11A(28) As String
-        Dim VDataDummy(201) As String
+        Dim VDataDummy(203) As String
 
         Dim DataCount As Integer
         Dim DataCountRemainder As Integer
@@ -62,11 +62,11 @@ Partial Public Class frmVIAmain
 
         Try
 
-            ' FirstDataIndex..Skip is the raw span to read. With PlotLow = 0 the valid range is
-            ' shifted down so it lands at index 0 of the final arrays.
+            ' FirstDataIndex..Skip is the raw span to read. The valid range is shifted down, so
+            ' sweep point k, raw index LowerValidDataIndex + k, lands at index k of the final arrays.
             If (PlotLow > 0) Then
-                FirstDataIndex = PlotLow
-                Skip = PlotLow + UpperValidDataIndex
+                FirstDataIndex = PlotLow + LowerValidDataIndex
+                Skip = UpperValidDataIndex
             ElseIf (PlotLow = 0) Then
                 FirstDataIndex = LowerValidDataIndex
                 Skip = UpperValidDataIndex

@@ -9,6 +9,7 @@ Public Class MainWindowTests
                 Assert.StartsWith("BRAVO PC Vision", .Text)
                 Assert.Equal(4, .TabControl1.TabPages.Count)
                 Assert.Equal(1, frmVIAmain.ComPort)
+                Assert.Equal(1, Run.Unit.Probes) 'the port that answered is not probed again
                 Assert.Equal("145,000,000 Hz", .txtFcInfo.Text)
                 Assert.Equal("14,500,000 Hz", .txtWidth.Text)
                 Assert.Equal("Bravo II", .txtUnitType.Text)

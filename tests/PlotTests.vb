@@ -46,13 +46,24 @@ Public Class PlotTests
     <Fact>
     Public Sub StoredTracesOpenPlotWindows()
         Using Run As New ProgramRun()
+            Run.Unit.Traces(2).LowerValid = 3 : Run.Unit.Traces(2).SweepPoints = 200 'raw points 0 to 203
+            Run.Unit.Traces(3).LowerValid = 3 : Run.Unit.Traces(3).PlotLow = 10
             Run.Main.TabControl1.SelectedTab = Run.Main.TabPage4
             Run.Main.btnM17.PerformClick()
             Run.Main.btnM20.PerformClick()
+            ProgramRun.WithDialog(Sub(Box) Box.Close(), Sub() Run.Main.btnM18.PerformClick())
+            ProgramRun.WithDialog(Sub(Box) Box.Close(), Sub() Run.Main.btnM19.PerformClick())
             Dim Plots As List(Of frmDrawS) = ProgramRun.Windows(Of frmDrawS)()
-            Assert.Equal(2, Plots.Count)
+            Assert.Equal(4, Plots.Count)
             Assert.Equal("memory 20", Plots(1).TChart1.Header.Text)
             Assert.Equal(Run.Unit.Traces(4).Fc / 1000000.0, Plots(1).Reactance.XValues(50), 2)
+            Assert.Equal(101, Plots(2).Reactance.Count)
+            Assert.Equal(91, Plots(3).Reactance.Count)
+            Assert.Equal((Run.Unit.Traces(3).Fc - Run.Unit.Traces(3).Width * 0.4) / 1000000.0, Plots(3).Reactance.XValues(0), 3)
+            For Each Plot As frmDrawS In Plots.Skip(2)
+                Assert.Equal(Run.Unit.Impedance(Plot.Reactance.XValues(0) * 1000000.0).Imaginary, Plot.Reactance.YValues(0), 1)
+                Assert.Equal(Run.Unit.Impedance(Plot.Reactance.XValues(50) * 1000000.0).Imaginary, Plot.Reactance.YValues(50), 1)
+            Next
             Assert.False(Run.Main.btnDrawS.Enabled)
         End Using
     End Sub
@@ -101,6 +112,18 @@ Public Class PlotTests
             Assert.Equal(100, Plot.TChart1.Axes.Left.Maximum)
             Assert.Equal("ohms", Plot.TChart1.Axes.Left.Title.Text)
             Assert.False(Plot.TChart1.Axes.Left.Automatic)
+            ProgramRun.WithDialog(Sub(Editor) 'the close box keeps the axes as they were
+                                      DirectCast(Editor, frmAxisEditor).txtMinSL.Text = "5"
+                                      Editor.Close()
+                                  End Sub, Sub() Plot.mnuAxisEditor.PerformClick())
+            Assert.Equal(0, Plot.TChart1.Axes.Left.Minimum)
+            ProgramRun.WithDialog(Sub(Editor) 'a cleared limit keeps its value, and the other axes are set
+                                      DirectCast(Editor, frmAxisEditor).txtMaxSL.Text = ""
+                                      DirectCast(Editor, frmAxisEditor).txtTitleB.Text = "MHz"
+                                      ProgramRun.Click(Editor, "OK")
+                                  End Sub, Sub() Plot.mnuAxisEditor.PerformClick())
+            Assert.Equal(100, Plot.TChart1.Axes.Left.Maximum)
+            Assert.Equal("MHz", Plot.TChart1.Axes.Bottom.Title.Text)
         End Using
     End Sub
 

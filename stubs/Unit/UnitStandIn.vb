@@ -17,17 +17,21 @@ Public Class UnitStandIn
         Public Mode As Integer = 101
         Public Zo As Integer = 50
         Public Title As String = "unit"
+        Public SweepPoints As Integer = 100
+        Public LowerValid As Integer = 0 'raw index of the first sweep point; the raw points before it lie below the band
+        Public PlotLow As Integer = 0
+        Public PlotHigh As Integer = 100
 
         Public Function Copy() As Setup
             Return DirectCast(MemberwiseClone(), Setup)
         End Function
     End Class
 
-    Public Const SweepPoints As Integer = 100
     Public R As Double = 5
     Public F0 As Double = 145000000.0
     Public Q As Double = 50
     Public Version As Integer = 81
+    Public Probes As Integer 'presence probes ("$") heard
     Public Current As Setup
     Public ReadOnly Stored(16) As Setup 'M01..M16
     Public ReadOnly Traces(8) As Setup 'M17..M24
@@ -105,6 +109,7 @@ Public Class UnitStandIn
                 Case "F"c : Current.Fc = CLng(value)
                 Case "W"c : Current.Width = CLng(value)
                 Case "Z"c : Current.Zo = CInt(value)
+                Case "$"c : Probes += 1
                 Case "D"c : Current.Mode = If(SweepsGain, CInt(value), 101)
             End Select
             Return "*"
@@ -126,16 +131,16 @@ Public Class UnitStandIn
 
     Private Function SetupRecord(ByVal s As Setup) As String
         Dim a(27) As Integer
-        a(0) = 1 : a(1) = 100 : a(4) = SweepPoints : a(5) = SweepPoints : a(6) = 10 : a(8) = 1 : a(9) = 5
-        a(14) = 7 : a(15) = If(SweepsGain, 8, 7) : a(18) = s.Zo : a(26) = SweepPoints
+        a(0) = 1 : a(1) = 100 : a(3) = s.PlotLow : a(4) = s.PlotHigh : a(5) = s.SweepPoints : a(6) = 10 : a(8) = 1 : a(9) = 5
+        a(14) = 7 : a(15) = If(SweepsGain, 8, 7) : a(18) = s.Zo : a(25) = s.LowerValid : a(26) = s.LowerValid + s.SweepPoints
         Dim text As New StringBuilder("S100F" & s.Fc & "W" & s.Width & "D" & s.Mode)
         For i As Integer = 0 To 26
             text.Append("A" & a(i))
         Next
         text.Append("A" & s.Title & "#")
-        Dim z(SweepPoints) As Complex
-        For i As Integer = 0 To SweepPoints
-            z(i) = Impedance(s.Fc - s.Width / 2 + i * s.Width / SweepPoints)
+        Dim z(s.LowerValid + s.SweepPoints) As Complex
+        For i As Integer = 0 To z.Length - 1
+            z(i) = Impedance(s.Fc - s.Width / 2 + (i - s.LowerValid) * s.Width / s.SweepPoints)
         Next
         For Each v As Complex In z
             text.Append("X" & Math.Round(v.Imaginary * 10))
