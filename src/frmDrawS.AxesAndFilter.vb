@@ -30,9 +30,9 @@ Partial Public Class frmDrawS
             .txtMaxSR.Text = Format(TChart1.Axes.Right.Maximum, "0.000")
             .txtMaxSB.Text = Format(TChart1.Axes.Bottom.Maximum, "0.000")
             ' Set titles for x and y axes
-            .txtTitleL.Text = CType(TChart1.Axes.Left.Title, Steema.TeeChart.Drawing.TextShape).Text
-            .txtTitleR.Text = CType(TChart1.Axes.Right.Title, Steema.TeeChart.Drawing.TextShape).Text
-            .txtTitleB.Text = CType(TChart1.Axes.Bottom.Title, Steema.TeeChart.Drawing.TextShape).Text
+            .txtTitleL.Text = TChart1.Axes.Left.Title.Text
+            .txtTitleR.Text = TChart1.Axes.Right.Title.Text
+            .txtTitleB.Text = TChart1.Axes.Bottom.Title.Text
             ' Set formats for axis labels
             .txtFormatL.Text = TChart1.Axes.Left.Labels.ValueFormat
             .txtFormatR.Text = TChart1.Axes.Right.Labels.ValueFormat
@@ -78,7 +78,7 @@ Partial Public Class frmDrawS
             If IsNumeric(.txtMinSL.Text) Then TChart1.Axes.Left.Minimum = .txtMinSL.Text
             If IsNumeric(.txtMaxSL.Text) Then TChart1.Axes.Left.Maximum = .txtMaxSL.Text
             ' Set the titles for the x and y axes
-            CType(TChart1.Axes.Left.Title, Steema.TeeChart.Drawing.TextShape).Text = .txtTitleL.Text
+            TChart1.Axes.Left.Title.Text = .txtTitleL.Text
             ' Set the axis labels formats
             TChart1.Axes.Left.Labels.ValueFormat = .txtFormatL.Text
 
@@ -93,7 +93,7 @@ Partial Public Class frmDrawS
             If IsNumeric(.txtMinSR.Text) Then TChart1.Axes.Right.Minimum = .txtMinSR.Text
             If IsNumeric(.txtMaxSR.Text) Then TChart1.Axes.Right.Maximum = .txtMaxSR.Text
             ' Set the titles for the x and y axes
-            CType(TChart1.Axes.Right.Title, Steema.TeeChart.Drawing.TextShape).Text = .txtTitleR.Text
+            TChart1.Axes.Right.Title.Text = .txtTitleR.Text
             ' Set the axis labels formats
             TChart1.Axes.Right.Labels.ValueFormat = .txtFormatR.Text
 
@@ -108,7 +108,7 @@ Partial Public Class frmDrawS
             If IsNumeric(.txtMinSB.Text) Then TChart1.Axes.Bottom.Minimum = .txtMinSB.Text
             If IsNumeric(.txtMaxSB.Text) Then TChart1.Axes.Bottom.Maximum = .txtMaxSB.Text
             ' Set the titles for the x and y axes
-            CType(TChart1.Axes.Bottom.Title, Steema.TeeChart.Drawing.TextShape).Text = .txtTitleB.Text
+            TChart1.Axes.Bottom.Title.Text = .txtTitleB.Text
             ' Set the axis labels formats
             TChart1.Axes.Bottom.Labels.ValueFormat = .txtFormatB.Text
         End With

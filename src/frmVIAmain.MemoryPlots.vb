@@ -42,23 +42,17 @@ Partial Public Class frmVIAmain
         Dim VdataR(203) As String
         Dim VdataG(203) As String
         Dim VdataP(203) As String
-        Dim VdataS11A(28) As String
         Dim VDataDummy(203) As String
 
         Dim DataCount As Integer
-        Dim DataCountRemainder As Integer
         Dim AllDataPoints As Integer
         Dim AddOn As Single
         Dim FcMinusBW As Single
-        Dim FcPlusBW As Single
         Dim ii As Integer
-        Dim Mem As New frmCurveTitle
         If SMen Is Nothing Then SMen = New frmDrawS
 
         Dim FirstDataIndex As Integer
         Dim Skip As Integer
-
-        Dim freqLocal1 As Single
 
         Try
 
@@ -175,14 +169,12 @@ Partial Public Class frmVIAmain
 
             Call CalcAll()
 
-            FcMinusBW = CSng(SystemFc - (SystemWidth / 2))
-            FcPlusBW = CSng(SystemFc + (SystemWidth / 2))
+            FcMinusBW = SystemFc - (SystemWidth / 2)
 
             ' Width 20 at Fc 100 with 200 sweep points gives a step of 0.1 and Freq from 90 to
             ' 110. The loop fills SweepPoints + 1 entries. Because the step is accumulated,
             ' rounding error grows toward the top end.
-            freqLocal1 = SystemWidth / SweepPoints
-            StepFreq = freqLocal1
+            StepFreq = SystemWidth / SweepPoints
 
             AddOn = 0
             ii = 0
@@ -190,7 +182,7 @@ Partial Public Class frmVIAmain
             'Fill the FREQ array with the frequencies from the lowest to the highest.
             For ii = 0 To SweepPoints
                 Freq(ii) = FcMinusBW + AddOn
-                AddOn = AddOn + freqLocal1
+                AddOn = AddOn + StepFreq
             Next
 
             ' The gain arrays are only filled in this mode.

@@ -336,7 +336,7 @@ Partial Public Class frmVIAmain
                         If index = PlotLow Then
                             Exit For
                         End If
-                        If CSng(GraphArray(index)) <= FQ6dBay Then 'found when we go lower but we can only stop when we have hit plot low
+                        If GraphArray(index) <= FQ6dBay Then 'found when we go lower but we can only stop when we have hit plot low
                             Exit For
                         End If
                     Next index
@@ -346,7 +346,7 @@ Partial Public Class frmVIAmain
                         If index = PlotLow Then
                             Exit For
                         End If
-                        If CSng(GraphArray(index)) >= FQ6dBay Then
+                        If GraphArray(index) >= FQ6dBay Then
                             Exit For
                         End If
                     Next index
@@ -904,7 +904,7 @@ ActionMessage:
                 ' "145,000,000 Hz". A field with no digits gives an empty string and CDbl throws
                 ' here.
                 SystemFc = CDbl(realFc) / 1000000 'System Center in MHz
-                txtFcInfo.Text = Format(CSng(SystemFc * 1000000), "###,000 Hz")
+                txtFcInfo.Text = Format(SystemFc * 1000000, "###,000 Hz")
 
                 SValues(0) = "F"
                 OriginalS100CommandStringValues(j) = Join(SValues, "")
@@ -946,7 +946,7 @@ ActionMessage:
                 ' Width follows the same rule as the centre frequency: Hz in the field, MHz in
                 ' SystemWidth.
                 SystemWidth = CDbl(realWidth) / 1000000 'System Width
-                txtWidth.Text = Format(CSng(SystemWidth * 1000000), "###,000 Hz")
+                txtWidth.Text = Format(SystemWidth * 1000000, "###,000 Hz")
                 SValues(0) = "W"
                 OriginalS100CommandStringValues(j) = Join(SValues, "")
                 j = j + 1

@@ -206,7 +206,7 @@ Namespace Steema.TeeChart
             g.Clear(Panel.Brush.Color)
             Dim plot As New Rectangle(60, 30, Math.Max(Width - 120, 10), Math.Max(Height - 70, 10))
             g.DrawRectangle(Pens.Black, plot)
-            Using font As New Font(Me.Font.FontFamily, CSng(Math.Max(Header.Font.Size, 6)), If(Header.Font.Underline, FontStyle.Underline, FontStyle.Regular))
+            Using font As New Font(Me.Font.FontFamily, Math.Max(Header.Font.Size, 6), If(Header.Font.Underline, FontStyle.Underline, FontStyle.Regular))
                 g.DrawString(Header.Text, font, New SolidBrush(Header.Font.Color), 60, 5)
             End Using
 

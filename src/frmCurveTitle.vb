@@ -1,4 +1,0 @@
-''' <summary>PlotMemory creates this window and uses nothing of it.</summary>
-Public Class frmCurveTitle
-    Inherits System.Windows.Forms.Form
-End Class
