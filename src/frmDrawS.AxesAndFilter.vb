@@ -133,7 +133,7 @@ Partial Public Class frmDrawS
     Public Function FilterArray(ByRef FArray() As Single)
         ' The nine weights are symmetric and sum to 1.000, so a flat run of readings keeps its
         ' level after smoothing.
-        Dim value() As Single = {0.024, 0.07, 0.129, 0.178, 0.198, 0.178, 0.129, 0.07, 0.024}
+        Dim HamWindow() As Single = {0.024, 0.07, 0.129, 0.178, 0.198, 0.178, 0.129, 0.07, 0.024}
         Dim x, n As Integer
         ' Row indexes run from 0 to 100, so PlotHigh must not exceed 100. A larger value throws,
         ' and the Catch below reports it.
@@ -146,7 +146,7 @@ Partial Public Class frmDrawS
             ' First list of for next loops multiplies filter matrix by current array
             For x = PlotLow To PlotHigh
                 For n = 0 To 8
-                    TempHolder(x, n) = FArray(x) * value(n)
+                    TempHolder(x, n) = FArray(x) * HamWindow(n)
                 Next
             Next
 
@@ -172,7 +172,7 @@ Partial Public Class frmDrawS
     End Function
 
     Public Function FilterArrayDiscardLater(ByRef FArray() As Single)
-        Dim value() As Single = {0.024, 0.07, 0.129, 0.178, 0.198, 0.178, 0.129, 0.07, 0.024}
+        Dim HamWindow() As Single = {0.024, 0.07, 0.129, 0.178, 0.198, 0.178, 0.129, 0.07, 0.024}
         ' Rows stop at 100, so NumberOfPoints above 101 throws here, and nothing in this method
         ' catches it.
         Dim TempHolder(100, 8) As Single
@@ -185,7 +185,7 @@ Partial Public Class frmDrawS
         ' First list of for next loops multiplies filter matrix by current array
         For x = 0 To (NumberOfPoints - 1)
             For n = 0 To 8
-                TempHolder(x, n) = FArray(x) * value(n)
+                TempHolder(x, n) = FArray(x) * HamWindow(n)
             Next
         Next
 

@@ -33,11 +33,11 @@ Partial Public Class frmVIAmain
 
     ''' <summary>
     ''' Reads the current memory trace into the shared final arrays, derives the other values and
-    ''' opens a plot window, or redraws SMen when one is given. Any exception, including a
+    ''' opens a plot window, or redraws Window when one is given. Any exception, including a
     ''' non-numeric reading or an index past the trimmed arrays, ends in one "Memory Read Error"
     ''' box and no plot, and False.
     ''' </summary>
-    Private Function PlotMemory(Optional ByVal SMen As frmDrawS = Nothing) As Boolean
+    Private Function PlotMemory(Optional ByVal Window As frmDrawS = Nothing) As Boolean
         Dim VdataX(203) As String
         Dim VdataR(203) As String
         Dim VdataG(203) As String
@@ -49,33 +49,34 @@ Partial Public Class frmVIAmain
         Dim AddOn As Single
         Dim FcMinusBW As Single
         Dim ii As Integer
-        If SMen Is Nothing Then SMen = New frmDrawS
+        If Window Is Nothing Then Window = New frmDrawS
 
         Dim FirstDataIndex As Integer
-        Dim Skip As Integer
+        Dim LastDataIndex As Integer
 
         Try
 
-            ' FirstDataIndex..Skip is the raw span to read. The valid range is shifted down, so
-            ' sweep point k, raw index LowerValidDataIndex + k, lands at index k of the final arrays.
+            ' FirstDataIndex..LastDataIndex is the raw span to read. The valid range is shifted
+            ' down, so sweep point k, raw index LowerValidDataIndex + k, lands at index k of the final
+            ' arrays.
             If (PlotLow > 0) Then
                 FirstDataIndex = PlotLow + LowerValidDataIndex
-                Skip = UpperValidDataIndex
+                LastDataIndex = UpperValidDataIndex
             ElseIf (PlotLow = 0) Then
                 FirstDataIndex = LowerValidDataIndex
-                Skip = UpperValidDataIndex
+                LastDataIndex = UpperValidDataIndex
             Else
                 MessageBox.Show("PlotLow Error.", "Data Error")
             End If
 
             'Extracting the Impedance Component...
             Call ExtractValue("X", VdataX, AllDataPoints)
-            ' Trims to the extracted count, so Skip must stay below AllDataPoints. The readings
-            ' are strings that Option Strict Off converts to numbers in the compare and divide
-            ' below.
+            ' Trims to the extracted count, so LastDataIndex must stay below AllDataPoints. The
+            ' readings are strings that Option Strict Off converts to numbers in the compare and
+            ' divide below.
             ReDim Preserve VdataX(AllDataPoints - 1)
 
-            For DataCount = FirstDataIndex To Skip
+            For DataCount = FirstDataIndex To LastDataIndex
                 ' A zero reading is stored as 0.01, so the scaled value is 0.001 and never exactly
                 ' zero. Raw 253 becomes 25.3.
                 If (VdataX(DataCount) = 0) Then
@@ -99,7 +100,7 @@ Partial Public Class frmVIAmain
             Call ExtractValue("R", VdataR, AllDataPoints)
             ReDim Preserve VdataR(AllDataPoints - 1)
 
-            For DataCount = FirstDataIndex To Skip
+            For DataCount = FirstDataIndex To LastDataIndex
                 ' Zero resistance becomes 1.0, which is 0.1 after scaling.
                 If (VdataR(DataCount) = 0) Then
                     VdataR(DataCount) = 1.0
@@ -125,7 +126,7 @@ Partial Public Class frmVIAmain
             Else
                 ReDim Preserve VdataG(AllDataPoints - 1)
 
-                For DataCount = FirstDataIndex To Skip
+                For DataCount = FirstDataIndex To LastDataIndex
                     If (VdataG(DataCount) = 0) Then
                         VdataG(DataCount) = 0.01
                     End If
@@ -144,7 +145,7 @@ Partial Public Class frmVIAmain
                 Call ExtractValue("P", VdataP, AllDataPoints)
                 ReDim Preserve VdataP(AllDataPoints - 1)
 
-                For DataCount = FirstDataIndex To Skip
+                For DataCount = FirstDataIndex To LastDataIndex
                     If (VdataP(DataCount) = 0) Then
                         VdataP(DataCount) = 0.01
                     End If
@@ -194,13 +195,13 @@ Partial Public Class frmVIAmain
 
             'calling the routine to plot the data and the graphs.
 
-            Call PlotCurves(SMen, Freq, PlotLow, PlotHigh, GlobalDataMode, XFinalArray, RFinalArray, ZFinalArray, AngleArray, GammaMagArray, GammaAngArray, SFinalArray, ReturnLossArray, LinearGainArray, PhaseAngleGainArray, GainLogArray, GroupDelayArray)
+            Call PlotCurves(Window, Freq, PlotLow, PlotHigh, GlobalDataMode, XFinalArray, RFinalArray, ZFinalArray, AngleArray, GammaMagArray, GammaAngArray, SFinalArray, ReturnLossArray, LinearGainArray, PhaseAngleGainArray, GainLogArray, GroupDelayArray)
             ' CInt rounds halves to even, so 201 sweep points start the readout at index 100 and
             ' 203 at 102. For an even count this index is the point at Fc.
-            Call ShowValues(SMen, SystemWidth, SystemFc, CInt(SweepPoints / 2), XFinalArray, RFinalArray, ZFinalArray, AngleArray, GammaMagArray, GammaAngArray, SFinalArray, ReturnLossArray, LinearGainArray, PhaseAngleGainArray, GainLogArray, GroupDelayArray, Q)
+            Call ShowValues(Window, SystemWidth, SystemFc, CInt(SweepPoints / 2), XFinalArray, RFinalArray, ZFinalArray, AngleArray, GammaMagArray, GammaAngArray, SFinalArray, ReturnLossArray, LinearGainArray, PhaseAngleGainArray, GainLogArray, GroupDelayArray, Q)
 
-            SMen.Text = "BRAVO PC Vision Memory PLOTS                                        GARMEREX Technology"
-            SMen.Show()
+            Window.Text = "BRAVO PC Vision Memory PLOTS                                        GARMEREX Technology"
+            Window.Show()
             Return True
 
 

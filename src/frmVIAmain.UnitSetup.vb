@@ -197,7 +197,7 @@ Partial Public Class frmVIAmain
                 Return (False)
             End Try
 
-        Catch eeee As Exception
+        Catch ex As Exception
             'if any problems occur within the above functions, close the standard channel
             'stream before exiting
             BravoPort.ClearInputBuffer()
@@ -220,7 +220,7 @@ Partial Public Class frmVIAmain
         Dim AverageFreqDev As Single 'average frequency deviation from Fo, center value
         Dim FQayLow As Single 'Linear interpolation line value calculated for lower frequency, 6 dB down
         Dim CurveMode As Integer 'decreasing or increasing curve around the center
-        Dim Slope As Single 'value found at the Qmax point
+        Dim ExtremeValue As Single 'value found at the Qmax point
         Dim QHigh As Integer 'index of the high corner point
         Dim QLow As Integer 'index of the low corner point
         Dim CornerLow As Integer 'state of the corner search, zero while the corners can be located
@@ -306,15 +306,15 @@ Partial Public Class frmVIAmain
                 Next index
             End If
 
-            Slope = GraphArray(QmaxIndex)
+            ExtremeValue = GraphArray(QmaxIndex)
 
             'if ValueLow rises higher than -3db QmaxIndex, assign it to Qmax Point
             If CurveMode = IncreasingMode Then
                 ' Threshold for the corner search is the extreme value scaled by the square root
                 ' of 2. A peak of 10 gives 7.07; on the decreasing branch a dip of 10 gives 14.14.
-                FQ6dBay = CSng(Slope / System.Math.Sqrt(2)) 'low value of center frequency determined from rate of change of corner frequencies
+                FQ6dBay = CSng(ExtremeValue / System.Math.Sqrt(2)) 'low value of center frequency determined from rate of change of corner frequencies
             Else
-                FQ6dBay = CSng(Slope * System.Math.Sqrt(2))
+                FQ6dBay = CSng(ExtremeValue * System.Math.Sqrt(2))
             End If
 
             If QmaxIndex = PlotLow Then
@@ -451,7 +451,7 @@ FindHighQ:
 
     Private Function SearchForUnit()
         Dim i As Integer
-        Dim btnMessageBTN As System.Windows.Forms.DialogResult
+        Dim Answer As System.Windows.Forms.DialogResult
         'search ports looking for Bravo
 SearchPorts:
         ' Probes COM1 to COM8 in order and stops at the first port that answers. The setup is then
@@ -474,15 +474,15 @@ SearchPorts:
             'Bravo not found
             UnitOnFlag = False
             btnAll.Enabled = False
-            btnMessageBTN = MessageBox.Show("No Unit Available On Any Ports. Connect and Turn On the Bravo Unit (Retry), Run the Program Anyway (Ignore) or Exit Program (Abort)", "Bravo Vision", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Question)
-            If btnMessageBTN = DialogResult.Abort Then
+            Answer = MessageBox.Show("No Unit Available On Any Ports. Connect and Turn On the Bravo Unit (Retry), Run the Program Anyway (Ignore) or Exit Program (Abort)", "Bravo Vision", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Question)
+            If Answer = DialogResult.Abort Then
                 Application.Exit()
-            ElseIf btnMessageBTN = DialogResult.Retry Then
+            ElseIf Answer = DialogResult.Retry Then
                 ' Retry waits 5 seconds and searches again, with no limit on how many times.
                 System.Threading.Thread.Sleep(5000)
                 Application.DoEvents()
                 GoTo SearchPorts
-            ElseIf btnMessageBTN = DialogResult.Ignore Then
+            ElseIf Answer = DialogResult.Ignore Then
                 'run the program without a unit
             End If
         End If
@@ -508,7 +508,7 @@ SearchPorts:
     End Sub
 
     Private Sub cmbGain_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGain.SelectionChangeCommitted
-        Dim btnMessageBTN As System.Windows.Forms.DialogResult
+        Dim Answer As System.Windows.Forms.DialogResult
 
 ActionMessage:
 
@@ -530,17 +530,17 @@ ActionMessage:
                 Case Else
             End Select
         Else 'Bravo Not Found
-            btnMessageBTN = MessageBox.Show("No Unit Available On Any Ports. Connect and Turn On the Bravo Unit (Retry), Run the Program Anyway (Ignore) or Exit Program (Abort)", "Bravo Vision", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Question)
-            If btnMessageBTN = DialogResult.Abort Then
+            Answer = MessageBox.Show("No Unit Available On Any Ports. Connect and Turn On the Bravo Unit (Retry), Run the Program Anyway (Ignore) or Exit Program (Abort)", "Bravo Vision", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Question)
+            If Answer = DialogResult.Abort Then
                 Application.Exit()
-            ElseIf btnMessageBTN = DialogResult.Retry Then
+            ElseIf Answer = DialogResult.Retry Then
                 System.Threading.Thread.Sleep(5000)
                 Application.DoEvents()
                 ' After a new search the flag is checked again from the top, so the selection is
                 ' applied once a unit is found.
                 SearchForUnit()
                 GoTo ActionMessage
-            ElseIf btnMessageBTN = DialogResult.Ignore Then
+            ElseIf Answer = DialogResult.Ignore Then
                 UnitOnFlag = False
                 btnAll.Enabled = False
                 Exit Sub
@@ -549,7 +549,7 @@ ActionMessage:
     End Sub
 
     Private Sub btnPoll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPoll.Click
-        Dim btnMessageBTN As System.Windows.Forms.DialogResult
+        Dim Answer As System.Windows.Forms.DialogResult
 
 
 ActionMessage:
@@ -561,15 +561,15 @@ ActionMessage:
             Find_VersionH()
             Find_PlotTypes()
         Else
-            btnMessageBTN = MessageBox.Show("No Unit Available On Any Ports. Connect and Turn On the Bravo Unit (Retry), Run the Program Anyway (Ignore) or Exit Program (Abort)", "Bravo Vision", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Question)
-            If btnMessageBTN = DialogResult.Abort Then
+            Answer = MessageBox.Show("No Unit Available On Any Ports. Connect and Turn On the Bravo Unit (Retry), Run the Program Anyway (Ignore) or Exit Program (Abort)", "Bravo Vision", MessageBoxButtons.AbortRetryIgnore, MessageBoxIcon.Question)
+            If Answer = DialogResult.Abort Then
                 Application.Exit()
-            ElseIf btnMessageBTN = DialogResult.Retry Then
+            ElseIf Answer = DialogResult.Retry Then
                 System.Threading.Thread.Sleep(5000)
                 Application.DoEvents()
                 SearchForUnit()
                 GoTo ActionMessage
-            ElseIf btnMessageBTN = DialogResult.Ignore Then
+            ElseIf Answer = DialogResult.Ignore Then
                 UnitOnFlag = False
                 btnAll.Enabled = False
                 Exit Sub
@@ -580,15 +580,15 @@ ActionMessage:
 
     Private Sub GetAValues()
         Dim i, xLength As Integer 'Bravo limit check-box states Bravo point
-        Dim ABalues(30) As String 'data value array used by all properties
+        Dim FoundAvalues(30) As String 'data value array used by all properties
 
-        ExtractValue("A", ABalues, xLength)
+        ExtractValue("A", FoundAvalues, xLength)
 
-        ' Copies the first 27 "A" fields, so ABalues needs at least 27 entries filled and the
+        ' Copies the first 27 "A" fields, so FoundAvalues needs at least 27 entries filled and the
         ' shared Avalues must already hold 27 slots. The CInt and CDbl conversions below throw on
         ' an empty field.
         For i = 0 To 26
-            Avalues(i) = ABalues(i)
+            Avalues(i) = FoundAvalues(i)
         Next i
 
         InstrumentMode = Avalues(0) 'Instrument mode
@@ -671,7 +671,7 @@ ActionMessage:
         ' Use filtered waveform data instead of raw data
         Dim i, k As Integer 'Loop countes
         Dim TempXArray(,) As Single 'Array is only after the nine weighting values have been applied to the filter
-        Dim ReminderLimit As Integer 'limit or length only valid data is processed, with the non-divisible number by 9 as a remainder
+        Dim RemainderLimit As Integer 'limit or length only valid data is processed, with the non-divisible number by 9 as a remainder
         Dim HamWindow() As Single 'The nine weighting values used to lowpass filter the data
 
         ' Fills the Hamming Array first with nine values that will be multiplied by each data value
@@ -692,8 +692,8 @@ ActionMessage:
 
         'rebuild the filtered verions of the data as FinalArray values 
 
-        ReminderLimit = PlotHigh - 8
-        For i = PlotLow To ReminderLimit Step 9
+        RemainderLimit = PlotHigh - 8
+        For i = PlotLow To RemainderLimit Step 9
             ' The nine weights add up to 1.000, so a flat input keeps its level. Each result is
             ' written at i + 4, the centre of its nine-point block. With PlotLow 0 and PlotHigh
             ' 100 that gives indexes 4, 13, ... 94; the other entries of XfilteredFinalArray keep
