@@ -129,8 +129,7 @@ Partial Public Class frmDrawArch
         End If
     End Sub
 
-    Private Sub mnuAxisEditor_Click(
-ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAxisEditor.Click
+    Private Sub mnuAxisEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAxisEditor.Click
         frmDrawS.EditAxes(TChart1, New frmAxisEditor, Me)
     End Sub
 

@@ -109,8 +109,7 @@ Partial Public Class frmVIAmain
         Return PlotMemory(Window)
     End Function
 
-    Private Sub btnDrawArchives_Click(
-ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrawArchives.Click
+    Private Sub btnDrawArchives_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrawArchives.Click
         Dim Arch As New frmDrawArch
 
         Arch.Show()

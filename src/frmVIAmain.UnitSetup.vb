@@ -706,7 +706,7 @@ ActionMessage:
     Private Sub btnClearArch_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearArch.Click
         Try
             'open the pv.ini profile file in the Bravo Vision Files directory
-            FileOpen(1, "c:\Program Files\GARMEREX-Technology\PV.ini", OpenMode.Output, OpenAccess.Write)
+            FileOpen(1, SettingsFile, OpenMode.Output, OpenAccess.Write)
 
             'close the pv.ini file following the write operation
             FileClose(1)
