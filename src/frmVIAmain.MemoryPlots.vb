@@ -59,11 +59,8 @@ Partial Public Class frmVIAmain
             ' FirstDataIndex..LastDataIndex is the raw span to read. The valid range is shifted
             ' down, so sweep point k, raw index LowerValidDataIndex + k, lands at index k of the final
             ' arrays.
-            If (PlotLow > 0) Then
+            If (PlotLow >= 0) Then
                 FirstDataIndex = PlotLow + LowerValidDataIndex
-                LastDataIndex = UpperValidDataIndex
-            ElseIf (PlotLow = 0) Then
-                FirstDataIndex = LowerValidDataIndex
                 LastDataIndex = UpperValidDataIndex
             Else
                 MessageBox.Show("PlotLow Error.", "Data Error")
